@@ -1,0 +1,54 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetupWizardToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetConnectionIntervalsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetTheRemoteApplicationPathToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SubSeverSetupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RegisterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WebsiteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SummaryGrp As System.Windows.Forms.ToolStrip
+    Friend WithEvents SaveBtn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Configuration As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DomainLbl As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents DomainsCombo As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents GroupsGrp As System.Windows.Forms.GroupBox
+    Friend WithEvents UserNameGrp As System.Windows.Forms.GroupBox
+    Friend WithEvents ComputersGrp As System.Windows.Forms.GroupBox
+    Friend WithEvents RemoteTab As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
+    Friend WithEvents UserNameLst As System.Windows.Forms.ListView
+    Friend WithEvents GroupsLst As System.Windows.Forms.ListView
+    Friend WithEvents ComputersLst As System.Windows.Forms.ListView
+    Friend WithEvents LicensingGrp As System.Windows.Forms.GroupBox
+    Friend WithEvents SummaryGrp1 As System.Windows.Forms.GroupBox
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents RemoveComputerConnectionBtn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents RefreshComputerList As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SelectAllComputersBtn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DeSelectAllComputersBtn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents RemoteConnectBtn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip3 As System.Windows.Forms.ToolStrip
+    Friend WithEvents RemoveGroupSettingsBtn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents RefreshGroupListBtn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SelectAllGroupBtn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DeselectAllGroupBtn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip2 As System.Windows.Forms.ToolStrip
+    Friend WithEvents DisableUserBtn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents RefreshUserListBtn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents UserSelectAllBtn As System.Windows.Forms.ToolStripButton
+End Class
