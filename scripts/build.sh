@@ -1,0 +1,8 @@
+#!/bin/bash
+# Builds the programs and the test projects (Debug, net48).
+set -e
+ROOT=$(cd "$(dirname "$0")/.." && pwd)
+cd "$ROOT"
+for proj in 003_SendEmail/src/SendEmail.vbproj tests/*/*.vbproj; do
+  dotnet build -nologo -v q "$proj"
+done

@@ -1,0 +1,63 @@
+' E1: SendEmail.exe started the way the client starts it, with Email.txt beside it.
+Public Class SendEmailTests
+
+    Private Shared Function PrepareFolder(ByVal host As String) As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "sendemail-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        Dim exe As String = GetType(Global.SendEmail.Crypto).Assembly.Location
+        File.Copy(exe, Path.Combine(dir, "SendEmail.exe"))
+        Dim key As String = "ENCRYPTION_KEY_PLACEHOLDER"
+        Dim values() As String = {"JWI39SJK2039", "False", host, "admin@example.com", "Logins exceeded", "client@example.com", "", "", "jdoe is logged in 2 times", "", "", "True"}
+        File.WriteAllLines(Path.Combine(dir, "Email.txt"), values.Select(Function(v) If(v = "", "", Global.SendEmail.Crypto.Encrypt(v, key))).ToArray())
+        Return dir
+    End Function
+
+    Private Shared Function StartProgram(ByVal dir As String) As Process
+        Return Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(dir, "SendEmail.exe") & """") With {.UseShellExecute = False})
+    End Function
+
+    Private Shared Function StartSmtpReceiver() As Process
+        Dim info As New ProcessStartInfo("python3", "-u -m smtpd -n -c DebuggingServer 127.0.0.1:25") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        Dim receiver As Process = Process.Start(info)
+        Threading.Thread.Sleep(1500)
+        Return receiver
+    End Function
+
+    <Fact>
+    Public Sub SendsTheMessageAndEnds()
+        Dim dir As String = PrepareFolder("127.0.0.1")
+        Dim receiver As Process = StartSmtpReceiver()
+        Try
+            Dim program As Process = StartProgram(dir)
+            Assert.True(program.WaitForExit(60000), "SendEmail did not end after sending")
+        Finally
+            receiver.Kill()
+        End Try
+        Dim received As String = receiver.StandardOutput.ReadToEnd()
+        Assert.Contains("Subject: Logins exceeded", received)
+        Assert.Contains("jdoe is logged in 2 times", received)
+        Assert.Contains("Email has been sent successfully!", File.ReadAllText(Path.Combine(dir, "SendEmail.log")))
+    End Sub
+
+    <Fact>
+    Public Sub RefusesAnEmptyHostAndSendsNothing()
+        Dim dir As String = PrepareFolder("")
+        Dim logFile As String = Path.Combine(dir, "SendEmail.log")
+        Dim program As Process = StartProgram(dir)
+        Try
+            Dim waited As Integer = 0
+            Do Until File.Exists(logFile) OrElse waited > 60000
+                Threading.Thread.Sleep(250)
+                waited += 250
+            Loop
+        Finally
+            ' A refused file leaves the invisible form running, as the program is written.
+            If Not program.HasExited Then program.Kill()
+        End Try
+        Dim log As String = File.ReadAllText(logFile)
+        Assert.Contains("Invalid Host Name", log)
+        Assert.DoesNotContain("sent successfully", log)
+    End Sub
+
+End Class
