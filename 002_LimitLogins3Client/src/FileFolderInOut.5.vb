@@ -286,8 +286,8 @@ Partial Module FileFolderInOut
                         MainFrm.SendEmailAuthenticated = drEmailSettings.GetString(4)
                         ' In the database only the user name and password are stored encrypted. In
                         ' Email.ini all six lines are encrypted.
-                        MainFrm.EmailUserName = Crypto.Decrypt(drEmailSettings.GetString(5), "ENCRYPTION_KEY_PLACEHOLDER")
-                        MainFrm.EmailPassword = Crypto.Decrypt(drEmailSettings.GetString(6), "ENCRYPTION_KEY_PLACEHOLDER")
+                        MainFrm.EmailUserName = Crypto.Decrypt(drEmailSettings.GetString(5), "CHANGE_ME_CRYPTO_PASSPHRASE")
+                        MainFrm.EmailPassword = Crypto.Decrypt(drEmailSettings.GetString(6), "CHANGE_ME_CRYPTO_PASSPHRASE")
                     End While
 
                     drEmailSettings.Close()
@@ -311,22 +311,22 @@ Partial Module FileFolderInOut
                     Do Until strLine Is Nothing
                         intLineCount = intLineCount + 1
                         If intLineCount = 1 Then
-                            MainFrm.EmailServer = Crypto.Decrypt(strLine, "ENCRYPTION_KEY_PLACEHOLDER")
+                            MainFrm.EmailServer = Crypto.Decrypt(strLine, "CHANGE_ME_CRYPTO_PASSPHRASE")
                         End If
                         If intLineCount = 2 Then
-                            MainFrm.EmailSender = Crypto.Decrypt(strLine, "ENCRYPTION_KEY_PLACEHOLDER")
+                            MainFrm.EmailSender = Crypto.Decrypt(strLine, "CHANGE_ME_CRYPTO_PASSPHRASE")
                         End If
                         If intLineCount = 3 Then
-                            MainFrm.EmailRecipient = Crypto.Decrypt(strLine, "ENCRYPTION_KEY_PLACEHOLDER")
+                            MainFrm.EmailRecipient = Crypto.Decrypt(strLine, "CHANGE_ME_CRYPTO_PASSPHRASE")
                         End If
                         If intLineCount = 4 Then
-                            MainFrm.SendEmailAuthenticated = Crypto.Decrypt(strLine, "ENCRYPTION_KEY_PLACEHOLDER")
+                            MainFrm.SendEmailAuthenticated = Crypto.Decrypt(strLine, "CHANGE_ME_CRYPTO_PASSPHRASE")
                         End If
                         If intLineCount = 5 Then
-                            MainFrm.EmailUserName = Crypto.Decrypt(strLine, "ENCRYPTION_KEY_PLACEHOLDER")
+                            MainFrm.EmailUserName = Crypto.Decrypt(strLine, "CHANGE_ME_CRYPTO_PASSPHRASE")
                         End If
                         If intLineCount = 6 Then
-                            MainFrm.EmailPassword = Crypto.Decrypt(strLine, "ENCRYPTION_KEY_PLACEHOLDER")
+                            MainFrm.EmailPassword = Crypto.Decrypt(strLine, "CHANGE_ME_CRYPTO_PASSPHRASE")
                         End If
                         strLine = objReader.ReadLine()
                     Loop

@@ -52,9 +52,9 @@ Partial Module FileFolderInOut
                 Dim fs As Object = New StreamWriter(strFileName)
                 ' The file layout is positional: three encrypted lines and then seven empty lines.
                 ' Keep the count and order.
-                fs.WriteLine(Crypto.Encrypt("M329J20218KWOIDJFEIWTL", "<ENCRYPTION_KEY>"))
-                fs.WriteLine(Crypto.Encrypt("Remote Enforcement", "<ENCRYPTION_KEY>"))
-                fs.WriteLine(Crypto.Encrypt(Enforcement, "<ENCRYPTION_KEY>"))
+                fs.WriteLine(Crypto.Encrypt("M329J20218KWOIDJFEIWTL", "jarkj;8923#$98234skdbfamjknh"))
+                fs.WriteLine(Crypto.Encrypt("Remote Enforcement", "jarkj;8923#$98234skdbfamjknh"))
+                fs.WriteLine(Crypto.Encrypt(Enforcement, "jarkj;8923#$98234skdbfamjknh"))
                 fs.WriteLine("")
                 fs.WriteLine("")
                 fs.WriteLine("")

@@ -42,7 +42,7 @@ Module FileFolderInOut
     End Function
 
     'Like textbox.readline.
-    Function ReadLine(ByVal strPathAndFileName As String, ByVal strLineNumber As Integer) As String
+    Function ReadLine(ByVal strPathAndFileName As String, ByVal strLineNumber As Integer, Optional ByVal strKey As String = "YOUR_ENCRYPTION_KEY") As String
         Try
             Dim intLineCount As Integer
             Dim strLine As String
@@ -58,7 +58,7 @@ Module FileFolderInOut
                 ' or beyond the end of the file, the result stays "".
                 If intLineCount = strLineNumber Then
                     If Not String.IsNullOrEmpty(strLine) Then
-                        strLineOut = Crypto.Decrypt(strLine, "YOUR_ENCRYPTION_KEY")
+                        strLineOut = Crypto.Decrypt(strLine, strKey)
                     End If
                 End If
                 strLine = ts.ReadLine

@@ -86,13 +86,13 @@ Partial Public Class MainFrm
             columnheader.Text = "Type"
             FinalGroupLst.Columns.Add(columnheader)
 
-200:        ServerShareData.Text = ReadLine(My.Application.Info.DirectoryPath & "\dmn-setup.dmn", 1)
+200:        ServerShareData.Text = ReadLine(My.Application.Info.DirectoryPath & "\dmn-setup.dmn", 1, "ENCRYPTION_KEY_PLACEHOLDER")
             ' Names are lowercased so that share paths and database rows match across computers.
             UserNameData.Text = LCase(Environment.UserName)
             ComputerNameData.Text = LCase(Environment.MachineName)
             LoadEmailSettings()
 
-            str1DomainName = ReadLine(My.Application.Info.DirectoryPath & "\dmn-setup.dmn", 2)
+            str1DomainName = ReadLine(My.Application.Info.DirectoryPath & "\dmn-setup.dmn", 2, "ENCRYPTION_KEY_PLACEHOLDER")
 
 
 250:        CALCheck()

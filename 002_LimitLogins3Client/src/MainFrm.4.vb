@@ -117,23 +117,23 @@ Partial Public Class MainFrm
         Try
             ' The exact title text is compared, so only the new-message balloon opens a message.
             If SysTrayIcon.BalloonTipTitle = "New Message Received" Then
-                If FileFolderInOut.ReadLine(ServerShareData.Text & "\Data\Remote\Message" & ComputerNameData.Text & ".rmt", 1) = "M329J20218KWOIDJFEIWTL" Then
+                If FileFolderInOut.ReadLine(ServerShareData.Text & "\Data\Remote\Message" & ComputerNameData.Text & ".rmt", 1, "ENCRYPTION_KEY_PLACEHOLDER") = "M329J20218KWOIDJFEIWTL" Then
 
                     Message.Show()
 
-                    Message.UserWhoSentData.Text = FileFolderInOut.ReadLine(ServerShareData.Text & "\Data\Remote\Message" & ComputerNameData.Text & ".rmt", 2)
-                    Message.FromComputerData.Text = FileFolderInOut.ReadLine(ServerShareData.Text & "\Data\Remote\Message" & ComputerNameData.Text & ".rmt", 3)
-                    str61MessageEnableSoundChk = FileFolderInOut.ReadLine(ServerShareData.Text & "\Data\Remote\Message" & ComputerNameData.Text & ".rmt", 6)
-                    str63MessageLoopChk = FileFolderInOut.ReadLine(ServerShareData.Text & "\Data\Remote\Message" & ComputerNameData.Text & ".rmt", 7)
-                    str62MessageEnableSoundCmbo = FileFolderInOut.ReadLine(ServerShareData.Text & "\Data\Remote\Message" & ComputerNameData.Text & ".rmt", 8)
+                    Message.UserWhoSentData.Text = FileFolderInOut.ReadLine(ServerShareData.Text & "\Data\Remote\Message" & ComputerNameData.Text & ".rmt", 2, "ENCRYPTION_KEY_PLACEHOLDER")
+                    Message.FromComputerData.Text = FileFolderInOut.ReadLine(ServerShareData.Text & "\Data\Remote\Message" & ComputerNameData.Text & ".rmt", 3, "ENCRYPTION_KEY_PLACEHOLDER")
+                    str61MessageEnableSoundChk = FileFolderInOut.ReadLine(ServerShareData.Text & "\Data\Remote\Message" & ComputerNameData.Text & ".rmt", 6, "ENCRYPTION_KEY_PLACEHOLDER")
+                    str63MessageLoopChk = FileFolderInOut.ReadLine(ServerShareData.Text & "\Data\Remote\Message" & ComputerNameData.Text & ".rmt", 7, "ENCRYPTION_KEY_PLACEHOLDER")
+                    str62MessageEnableSoundCmbo = FileFolderInOut.ReadLine(ServerShareData.Text & "\Data\Remote\Message" & ComputerNameData.Text & ".rmt", 8, "ENCRYPTION_KEY_PLACEHOLDER")
 
-                    Message.MessageTxt.Text = FileFolderInOut.ReadLine(ServerShareData.Text & "\Data\Remote\Message" & ComputerNameData.Text & ".rmt", 9)
+                    Message.MessageTxt.Text = FileFolderInOut.ReadLine(ServerShareData.Text & "\Data\Remote\Message" & ComputerNameData.Text & ".rmt", 9, "ENCRYPTION_KEY_PLACEHOLDER")
 
-                    If FileFolderInOut.ReadLine(ServerShareData.Text & "\Data\Remote\Message" & ComputerNameData.Text & ".rmt", 4) = "True" Then
+                    If FileFolderInOut.ReadLine(ServerShareData.Text & "\Data\Remote\Message" & ComputerNameData.Text & ".rmt", 4, "ENCRYPTION_KEY_PLACEHOLDER") = "True" Then
                         Message.ReplyBtn.Enabled = True
                     End If
 
-                    Message.LastMessageTimeData.Text = FileFolderInOut.ReadLine(ServerShareData.Text & "\Data\Remote\Message" & ComputerNameData.Text & ".rmt", 5)
+                    Message.LastMessageTimeData.Text = FileFolderInOut.ReadLine(ServerShareData.Text & "\Data\Remote\Message" & ComputerNameData.Text & ".rmt", 5, "ENCRYPTION_KEY_PLACEHOLDER")
 
                     ' The file is deleted after reading, so each message is shown only once.
                     File.Delete(ServerShareData.Text & "\Data\Remote\Message" & ComputerNameData.Text & ".rmt")
