@@ -125,7 +125,7 @@ Partial Public Class Form1
         RemoveComputerConnection1()
     End Sub
 
-    Private Sub Form1_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         If GroupsFilterCmbo.SelectedIndex < 0 Then
             ' Items(0) requires each filter combo to hold at least one entry.
             GroupsFilterCmbo.SelectedItem = GroupsFilterCmbo.Items(0)

@@ -3,8 +3,41 @@ Imports System.Data.OleDb
 Imports System.DirectoryServices
 Imports Microsoft.Win32
 Imports MySql.Data
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+    Public columnheader As ColumnHeader
+    Public FinishedLoading As Boolean
+    Public ClientPassword As String
+    'Database settings found by CheckIfDB, read by MySQL.LoadDBSettings
+    Public dbGlobalIsSet, dbDomainIsSet, dbSubServerIsSet, dbFileshareIsSet As Boolean
+    Public dbServer, dbName, dbUser, dbPass, dbType As String
+    'English texts until ChangeLanguage replaces them
+    Public langDisabled As String = "Disabled"
+    Public langNotSet As String = "Not Set"
+    Public langNoneSelected As String = "None Selected"
+    Public langNotCurrentlySet As String = "Not Currently Set"
+    Public langShowAll As String = "Show All"
+    Public langShowOnlyEnabled As String = "Show Only Enabled"
+    Public langShowOnlyDisabled As String = "Show Only Disabled"
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
 
     Friend WithEvents SearchGroupsLbl As System.Windows.Forms.Label
     Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
@@ -26,7 +59,7 @@ Partial Public Class Form1
     ''' Saves the view state. Combo boxes are saved by SelectedIndex, so on the next start they are
     ''' restored by position, not by text. The access method is the one saved as text.
     ''' </summary>
-    Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         StarterForm.Close()
 
         SaveSetting("Settings", "OnExit", "GroupsFilter", GroupsFilterCmbo.SelectedIndex)
@@ -47,7 +80,7 @@ Partial Public Class Form1
     ''' A setting read back as "" means it was never saved, and the designer default or the fallback
     ''' below is kept. Saved Checked values come back as the strings "True" or "False".
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If GetSetting("Settings", "OnExit", "GroupFilterChecked", "") <> "" Then
             SearchGroupsBtn.Checked = GetSetting("Settings", "OnExit", "GroupFilterChecked", "")
             If SearchGroupsBtn.Checked = True Then
@@ -298,6 +331,24 @@ Partial Public Class Form1
         CurrentLoginsData.Text = langNotSet
 
         Cursor = Cursors.Default
+    End Sub
+    ''' <summary>
+    ''' Selecting groups lists their members (unless Speedy is on) and shows the group's policy.
+    ''' </summary>
+    Private Sub GroupsLst_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GroupsLst.MouseUp
+        Me.Cursor = Cursors.WaitCursor
+        GroupsGrp.BackgroundImage = My.Resources.ClickGroupBackground2
+        UserNameGrp.BackgroundImage = Nothing
+        GroupWillBeSaved.Checked = True
+        UserNameLst.Items.Clear()
+        If SpeedyGroupBtnChk.Checked = False Then
+            For Each Group As ListViewItem In GroupsLst.SelectedItems
+                GetGroupUsers(DomainsCombo.Text, Group.Text)
+            Next
+        End If
+        If GroupsLst.SelectedItems.Count > 0 Then FileFolderInOut.ClickUserList(False)
+        GeneralSystem.RemoveDuplicatesFromListBox(UserNameLst)
+        Me.Cursor = Cursors.Default
     End Sub
     Private Sub GroupsLst_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupsLst.SelectedIndexChanged
     End Sub

@@ -16,7 +16,7 @@ Module MySQL
         If Form1.dbGlobalIsSet = True Or Form1.dbDomainIsSet = True Or Form1.dbSubServerIsSet = True Then
             ' The port is always 3306 and the connect timeout 20 seconds; only name, server, user
             ' and password come from Form1.
-            Dim connection_string As String = "Database=" & Form1.dbName & ";Network Address=" & Form1.dbServer & ";Port=3306;User Id=" & Form1.dbUser & ";Password=" & Form1.dbPass & ";Connection Timeout=20"
+            Dim connection_string As String = "Database=" & Form1.dbName & ";Server=" & Form1.dbServer & ";Port=3306;User Id=" & Form1.dbUser & ";Password=" & Form1.dbPass & ";Connection Timeout=20"
             LoadDBSettings = connection_string
         Else
 

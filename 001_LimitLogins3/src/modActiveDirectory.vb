@@ -92,7 +92,7 @@ Module modActiveDirectory
         Dim strDomain As String
 
         strDomain = System.Security.Principal.WindowsIdentity.GetCurrent().Name
-        strDomain = Mid(strDomain, 1, InStr(strDomain, "\") - 1)
+        strDomain = Mid(strDomain, 1, Math.Max(InStr(strDomain, "\") - 1, 0))
 
         Return strDomain
     End Function
