@@ -32,11 +32,19 @@ Module GeneralSystem
 
     ' Free and total space of a drive, in MB.
     Public Function GetFreeSpace(ByVal strDrive As String) As Long
-        Return New DriveInfo(strDrive).AvailableFreeSpace \ 1048576
+        Return GetDrive(strDrive).AvailableFreeSpace \ 1048576
     End Function
 
     Public Function GetTotalSpace(ByVal strDrive As String) As Long
-        Return New DriveInfo(strDrive).TotalSize \ 1048576
+        Return GetDrive(strDrive).TotalSize \ 1048576
+    End Function
+
+    ' Where the file system has one root and no drive letters (Mono on Linux), the root's drive.
+    Private Function GetDrive(ByVal strDrive As String) As DriveInfo
+        For Each drvInfo As DriveInfo In DriveInfo.GetDrives()
+            If String.Compare(drvInfo.Name, strDrive, True) = 0 Then Return drvInfo
+        Next
+        Return New DriveInfo(Path.GetPathRoot(Path.GetTempPath()))
     End Function
 
     Public Function GetSerialNumber() As String
@@ -46,7 +54,7 @@ Module GeneralSystem
                 GetSerialNumber = mo("SerialNumber")
             Next
         Catch ex As Exception
-            WriteErrorLog("Error - Line(" & Err.Erl & ") - Err#(" & Err.Number & ") - " & ex.StackTrace & " - (" & Err.Description & ")")
+            ' No WMI on this runtime (Mono): the serial stays empty.
         End Try
     End Function
 
