@@ -191,7 +191,7 @@ Partial Module FileFolderInOut
                 datTrial = Decrypt(ReadLine(My.Application.Info.DirectoryPath & "\Ini\ClientPreferences.ini", 2), "ENCRYPTION_KEY_PLACEHOLDER")
                 Return Encrypt(datTrial, "ENCRYPTION_KEY_PLACEHOLDER")
             ElseIf ReadRegistry(Microsoft.Win32.Registry.LocalMachine, "SOFTWARE\Microsoft\Windows\CurrentVersion\WindowsShared", "L-Int4") <> "" Then
-                datTrial = Decrypt(ReadRegistry(Microsoft.Win32.Registry.LocalMachine, "SOFTWARE\Microsoft\Windows\CurrentVersion\WindowsShared", "L-Int4"), "REGISTRY_KEY_PLACEHOLDER")
+                datTrial = Decrypt(ReadRegistry(Microsoft.Win32.Registry.LocalMachine, "SOFTWARE\Microsoft\Windows\CurrentVersion\WindowsShared", "L-Int4"), "an2cdj#*(@()*$*3jdka;jfkz")
             End If
             ' For a DateTime, Nothing means its minimum value. This line resets an unset date
             ' to today.

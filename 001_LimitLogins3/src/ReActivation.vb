@@ -29,14 +29,14 @@ Public Class ReActivation
 
             '##Set Date Expires from the ReActivation Code
             ExpirationDate = CDate(Crypto.Decrypt(Crypto.Decrypt(ActivationCodeData.Text, "CRYPTO_KEY_PLACEHOLDER"), _
-                                                          "CRYPTO_KEY_PLACEHOLDER"))
+                                                          "an2cdj#*(@()*$*3jdka;jfkz"))
             '##Write data to the registry
             GeneralSystem.WriteRegistry(Registry.LocalMachine, "SOFTWARE\Microsoft\Windows\CurrentVersion\WindowsShared", "L-Int4", Crypto.Decrypt(ActivationCodeData.Text, "CRYPTO_KEY_PLACEHOLDER"))
             '##Update UI
             MsgBox("Thanks for ReActivating!", MsgBoxStyle.Information, "Thanks!")
 
             '##Set date expires label text
-            DateExpiresLbl.Text = (Crypto.Decrypt(Crypto.Decrypt(ActivationCodeData.Text, "CRYPTO_KEY_PLACEHOLDER"), "CRYPTO_KEY_PLACEHOLDER"))
+            DateExpiresLbl.Text = (Crypto.Decrypt(Crypto.Decrypt(ActivationCodeData.Text, "CRYPTO_KEY_PLACEHOLDER"), "an2cdj#*(@()*$*3jdka;jfkz"))
             Close()
         Catch ex As Exception
             If Err.Number = 13 Then
@@ -61,7 +61,7 @@ Public Class ReActivation
                                       "L-Int4") <> "" Then
             ExpirationDate = CDate(Crypto.Decrypt(CStr(GeneralSystem.ReadRegistry _
                                             (Registry.LocalMachine, "SOFTWARE\Microsoft\Windows\CurrentVersion\WindowsShared", _
-                                            "L-Int4")), "CRYPTO_KEY_PLACEHOLDER"))
+                                            "L-Int4")), "an2cdj#*(@()*$*3jdka;jfkz"))
             ExpirationDate = ExpirationDate.AddDays(365)
             DateExpiresLbl.Text = CStr(ExpirationDate)
         End If
