@@ -176,8 +176,8 @@ Partial Public Class MainFrm
         End If
     End Sub
 
-    Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItemNEW.Click
+        SysTrayIcon_MouseDoubleClick(sender, Nothing)
     End Sub
 
     Private Sub MainFrm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize

@@ -30,6 +30,7 @@ Partial Class Message
         '
         'UserWhoSentLbl
         '
+        Me.UserWhoSentLbl.AutoSize = True
         Me.UserWhoSentLbl.Location = New System.Drawing.Point(12, 12)
         Me.UserWhoSentLbl.Name = "UserWhoSentLbl"
         Me.UserWhoSentLbl.Size = New System.Drawing.Size(100, 13)
@@ -37,12 +38,14 @@ Partial Class Message
         '
         'UserWhoSentData
         '
+        Me.UserWhoSentData.AutoSize = True
         Me.UserWhoSentData.Location = New System.Drawing.Point(118, 12)
         Me.UserWhoSentData.Name = "UserWhoSentData"
         Me.UserWhoSentData.Size = New System.Drawing.Size(250, 13)
         '
         'FromComputerLbl
         '
+        Me.FromComputerLbl.AutoSize = True
         Me.FromComputerLbl.Location = New System.Drawing.Point(12, 30)
         Me.FromComputerLbl.Name = "FromComputerLbl"
         Me.FromComputerLbl.Size = New System.Drawing.Size(100, 13)
@@ -50,12 +53,14 @@ Partial Class Message
         '
         'FromComputerData
         '
+        Me.FromComputerData.AutoSize = True
         Me.FromComputerData.Location = New System.Drawing.Point(118, 30)
         Me.FromComputerData.Name = "FromComputerData"
         Me.FromComputerData.Size = New System.Drawing.Size(250, 13)
         '
         'LastMessageTimeLbl
         '
+        Me.LastMessageTimeLbl.AutoSize = True
         Me.LastMessageTimeLbl.Location = New System.Drawing.Point(12, 48)
         Me.LastMessageTimeLbl.Name = "LastMessageTimeLbl"
         Me.LastMessageTimeLbl.Size = New System.Drawing.Size(100, 13)
@@ -63,6 +68,7 @@ Partial Class Message
         '
         'LastMessageTimeData
         '
+        Me.LastMessageTimeData.AutoSize = True
         Me.LastMessageTimeData.Location = New System.Drawing.Point(118, 48)
         Me.LastMessageTimeData.Name = "LastMessageTimeData"
         Me.LastMessageTimeData.Size = New System.Drawing.Size(250, 13)
