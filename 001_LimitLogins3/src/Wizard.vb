@@ -61,7 +61,6 @@ Public Class Wizard
             MsgBox("Please enter the database server, name and user.", MsgBoxStyle.Information, "Try Again")
         Else
             SaveServerShare()
-            MsgBox("The database settings were saved.", MsgBoxStyle.Information, "Saved")
         End If
     End Sub
 
