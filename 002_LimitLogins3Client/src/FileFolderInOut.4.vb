@@ -80,6 +80,8 @@ Partial Module FileFolderInOut
                     If s <> "" Then
                         s = Strip(s, MainFrm.str39ServerSharePath & "\Data\Logins\" & MainFrm.UserNameData.Text & "\")
                         s = Strip(s, ".lgn")
+                        ' Mono joins the listed names to a "\"-path with "/": keep the name only.
+                        s = IO.Path.GetFileName(s)
                         MainFrm.ComputersLst.Items.Add(s, 2)
                     End If
                 Next
@@ -142,6 +144,8 @@ Partial Module FileFolderInOut
                     If s <> "" Then
                         s = Strip(s, MainFrm.ServerShareData.Text & "\Data\Logins\" & MainFrm.UserNameData.Text & "\")
                         s = Strip(s, ".lgn")
+                        ' Mono joins the listed names to a "\"-path with "/": keep the name only.
+                        s = IO.Path.GetFileName(s)
                         ' File mode lists every computer of the user with image 0, including this
                         ' one.
                         Enforcement.ComputersLst.Items.Add(s, 0)

@@ -156,6 +156,8 @@ Partial Module FileFolderInOut
                             If Line <> "" Then
                                 Line = Strip(Line, MainFrm.str39ServerSharePath & "\Data\Logins\" & MainFrm.UserNameData.Text & "\")
                                 Line = Strip(Line, ".lgn")
+                                ' Mono joins the listed names to a "\"-path with "/": keep the name only.
+                                Line = IO.Path.GetFileName(Line)
                                 CreateRemoteEnforcement(Enforcement, Line)
                             End If
                         Next
@@ -169,6 +171,8 @@ Partial Module FileFolderInOut
                             If Line <> "" Then
                                 Line = Strip(Line, MainFrm.str39ServerSharePath & "\Data\Logins\" & MainFrm.UserNameData.Text & "\")
                                 Line = Strip(Line, ".lgn")
+                                ' Mono joins the listed names to a "\"-path with "/": keep the name only.
+                                Line = IO.Path.GetFileName(Line)
                                 If Line <> MainFrm.ComputerNameData.Text Then
                                     CreateRemoteEnforcement(Enforcement, Line)
                                 End If
