@@ -12,8 +12,47 @@ Public Class EmailSetup
     End Sub
 
     Private Sub EmailSaveBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmailSaveBtn.Click
-        ' The dialog stays open after saving.
+        ' The dialog stays open after saving; Form1 shows what was saved. SaveEmailSettings reads
+        ' the Wizard's e-mail fields, which have the same names, so they take this dialog's values.
+        With Wizard
+            .EmailServerData.Text = EmailServerData.Text
+            .EmailSenderData.Text = EmailSenderData.Text
+            .EmailRecipientData.Text = EmailRecipientData.Text
+            .SendAuthenticatedChk.Checked = SendAuthenticatedChk.Checked
+            .UserNameData.Text = UserNameData.Text
+            .PasswordData.Text = PasswordData.Text
+        End With
         FileFolderInOut.SaveEmailSettings()
+        FileFolderInOut.LoadEmailSettings()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the saved settings: what LoadEmailSettings put on Form1, and the sign-in from the same store.
+    ''' </summary>
+    Private Sub EmailSetup_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        If Form1.EmailServerData.Text = Form1.langNotCurrentlySet Or Form1.EmailServerData.Text = "" Then Exit Sub
+        Try
+            EmailServerData.Text = Form1.EmailServerData.Text
+            EmailSenderData.Text = Form1.EmailFromData.Text
+            EmailRecipientData.Text = Form1.EmailToData.Text
+            SendAuthenticatedChk.Checked = Form1.EmailAuthData.Text
+            Dim Saved() As String
+            If CheckIfDB() = True Then
+                Dim Conn As New Global.MySql.Data.MySqlClient.MySqlConnection(MySQL.LoadDBSettings())
+                Conn.Open()
+                Dim rdr As Global.MySql.Data.MySqlClient.MySqlDataReader = New Global.MySql.Data.MySqlClient.MySqlCommand("SELECT * FROM email", Conn).ExecuteReader
+                While rdr.Read
+                    Saved = New String() {rdr.GetString(5), rdr.GetString(6)}
+                End While
+                Conn.Close()
+            Else
+                Saved = New String() {ReadLine(Form1.DirectoryData.Text & "\Ini\Email\Email.ini", 5), ReadLine(Form1.DirectoryData.Text & "\Ini\Email\Email.ini", 6)}
+            End If
+            UserNameData.Text = Crypto.Decrypt(Saved(0), "CHANGE_ME_CRYPTO_PASSPHRASE")
+            PasswordData.Text = Crypto.Decrypt(Saved(1), "CHANGE_ME_CRYPTO_PASSPHRASE")
+        Catch ex As Exception
+            WriteErrorLog("Error - Line(" & Err.Erl & ") - Err#(" & Err.Number & ") - " & ex.StackTrace & " - (" & Err.Description & ")")
+        End Try
     End Sub
 
     Private Sub CancelBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelBtn.Click

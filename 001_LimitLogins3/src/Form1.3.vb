@@ -41,6 +41,12 @@ Partial Public Class Form1
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         About.Show()
     End Sub
+    Private Sub LanguageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LanguageToolStripMenuItem.Click
+        ChangeLanguageFrm.Show()
+    End Sub
+    Private Sub ChangeEmailServerBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeEmailServerBtn.Click
+        EmailSetup.Show()
+    End Sub
 
 #Region "Buttons"
     Private Sub RemoveGroupSettingsBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveGroupSettingsBtn.Click
@@ -248,7 +254,7 @@ Partial Public Class Form1
                 value = 0
                 ' The setting is stored encrypted and is decrypted again on every click. An empty
                 ' setting never reaches here.
-                ConPath = Crypto.Decrypt(GetSetting("Settings", "Preferences", "RemoteConnection", ""), "REPLACE_WITH_ENCRYPTION_KEY")
+                ConPath = Crypto.Decrypt(GetSetting("Settings", "Preferences", "RemoteConnection", ""), "<encryption-key>")
 
                 lvi = ComputersLst.SelectedItems(value)
                 ' One process is started per selected computer. The value counter indexes
@@ -283,7 +289,7 @@ Partial Public Class Form1
                 Dim lvi, ConPath
                 Dim value As Object
                 value = 0
-                ConPath = Crypto.Decrypt(GetSetting("Settings", "Preferences", "RemoteConnection", ""), "REPLACE_WITH_ENCRYPTION_KEY")
+                ConPath = Crypto.Decrypt(GetSetting("Settings", "Preferences", "RemoteConnection", ""), "<encryption-key>")
 
                 lvi = ComputerInfoLst.SelectedItems(value)
                 For Each lvi In ComputerInfoLst.SelectedItems
