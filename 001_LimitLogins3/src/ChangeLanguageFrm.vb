@@ -4,6 +4,9 @@ Public Class ChangeLanguageFrm
 
     Private Sub ChangeBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeBtn.Click
         Me.Cursor = Cursors.WaitCursor
+        ' ChangeLanguage refills the filter lists, so their choices are kept from before it.
+        Dim showAllGrp As Object = Form1.GroupsFilterCmbo.SelectedIndex
+        Dim showAll As Object = Form1.UsersFilterCmbo.SelectedIndex
         ChangeLanguage(LanguageBox.Text) ' language thrown to Sub to save to disk so we can load later
         CancelBtn.Text = "Clo&se"
         If File.Exists(My.Application.Info.DirectoryPath & "\Language.ini") Then
@@ -19,23 +22,23 @@ Public Class ChangeLanguageFrm
                 LanREAD = LanOPEN.ReadLine()
             End While
             LanOPEN.Close()
-            Dim showAllGrp As Object = Form1.GroupsFilterCmbo.SelectedIndex
 
             Form1.GroupsFilterCmbo.Items.Clear()
             Form1.GroupsFilterCmbo.Items.Add(Form1.langShowAll)
             Form1.GroupsFilterCmbo.Items.Add(Form1.langShowOnlyEnabled)
             Form1.GroupsFilterCmbo.Items.Add(Form1.langShowOnlyDisabled)
+            Form1.GroupsFilterCmbo.Items.Add("Show Only Cached Groups")
             If showAllGrp < 0 Then
                 showAllGrp = 0
             End If
             Form1.GroupsFilterCmbo.Text = Form1.GroupsFilterCmbo.Items(showAllGrp)
 
-            Dim showAll As Object = Form1.UsersFilterCmbo.SelectedIndex
 
             Form1.UsersFilterCmbo.Items.Clear()
             Form1.UsersFilterCmbo.Items.Add(Form1.langShowAll)
             Form1.UsersFilterCmbo.Items.Add(Form1.langShowOnlyEnabled)
             Form1.UsersFilterCmbo.Items.Add(Form1.langShowOnlyDisabled)
+            Form1.UsersFilterCmbo.Items.Add("Show Only Cached Users")
             If showAll < 0 Then
                 showAll = 0
             End If
@@ -61,7 +64,7 @@ Public Class ChangeLanguageFrm
                 For Each tFile As String In filteredFiles
                     Dim langFile As String = tFile
                     If langFile <> "" Then
-                        langFile = Strip(langFile, My.Application.Info.DirectoryPath & "\Languages\")
+                        langFile = Path.GetFileName(langFile)
                         langFile = Strip(langFile, ".ini")
                         LanguageBox.Items.Add(langFile)
                     End If

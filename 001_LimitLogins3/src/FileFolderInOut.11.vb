@@ -262,15 +262,17 @@ Partial Module FileFolderInOut
                     ' after the last line. A file shorter than 266 lines leaves those fields at
                     ' their previous values, and the lists show those. Both lists get the same
                     ' three entries in the same positions: langShowAll, then langShowOnlyEnabled,
-                    ' then langShowOnlyDisabled.
+                    ' then langShowOnlyDisabled, and the designer's cached entry as index 3.
                     Form1.GroupsFilterCmbo.Items.Clear()
                     Form1.GroupsFilterCmbo.Items.Add(Form1.langShowAll)
                     Form1.GroupsFilterCmbo.Items.Add(Form1.langShowOnlyEnabled)
                     Form1.GroupsFilterCmbo.Items.Add(Form1.langShowOnlyDisabled)
+                    Form1.GroupsFilterCmbo.Items.Add("Show Only Cached Groups")
                     Form1.UsersFilterCmbo.Items.Clear()
                     Form1.UsersFilterCmbo.Items.Add(Form1.langShowAll)
                     Form1.UsersFilterCmbo.Items.Add(Form1.langShowOnlyEnabled)
                     Form1.UsersFilterCmbo.Items.Add(Form1.langShowOnlyDisabled)
+                    Form1.UsersFilterCmbo.Items.Add("Show Only Cached Users")
                     'Read Next Line
                     ReadLanguageLine = LanguageReader.ReadLine()
                 End While

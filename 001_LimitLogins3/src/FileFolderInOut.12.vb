@@ -29,7 +29,7 @@ Partial Module FileFolderInOut
                     If Not (fileName = "") Then
                         ' Strip is given both the folder prefix and the extension, so the item
                         ' keeps only the bare file name.
-                        strAddString = Strip(fileName, My.Application.Info.DirectoryPath & "\Languages\")
+                        strAddString = Path.GetFileName(fileName)
                         strAddString = Strip(strAddString, ".ini")
                         Form1.ClientLanguageCmbo.Items.Add(strAddString)
                     End If
@@ -73,7 +73,7 @@ Partial Module FileFolderInOut
                 For Each fileName In fileEntries
 
                     If Not (fileName = "") Then
-                        strAddString = Strip(fileName, My.Application.Info.DirectoryPath & "\Sounds\")
+                        strAddString = Path.GetFileName(fileName)
                         strAddString = Strip(strAddString, ".wav")
                         Form1.EnableSoundCmbo.Items.Add(strAddString)
                         Form1.TimeEnableSoundCmbo.Items.Add(strAddString)
@@ -233,7 +233,7 @@ Partial Module FileFolderInOut
                 For Each fileName In fileEntries
 
                     If Not (fileName = "") Then
-                        strAddString = Strip(fileName, My.Application.Info.DirectoryPath & "\Ini\SubServers\" & Form1.DomainsCombo.Text & "\")
+                        strAddString = Path.GetFileName(fileName)
                         strAddString = Strip(strAddString, ".sub")
                         Form1.SubServerCmbo.Items.Add(strAddString)
                     End If
@@ -346,7 +346,7 @@ Partial Module FileFolderInOut
                     Dim fileEntries As String() = Directory.GetFiles(My.Application.Info.DirectoryPath & "\ClientInstallFiles\Languages", "*.ini")
                     Dim languageFile As String
                     For Each languageFile In fileEntries
-                        Dim strFileName As Object = Strip(languageFile, My.Application.Info.DirectoryPath & "\ClientInstallFiles\Languages\")
+                        Dim strFileName As Object = Path.GetFileName(languageFile)
                         File.Copy(languageFile, ServerShareDir & "\Languages\" & strFileName)
                     Next languageFile
                 End If

@@ -19,7 +19,7 @@ Public Class Help
                 Dim strFileNames As String
                 For Each strFileNames In fileArray
                     If strFileNames <> "" Then
-                        strFileNames = Strip(strFileNames, My.Application.Info.DirectoryPath & "\Help\")
+                        strFileNames = IO.Path.GetFileName(strFileNames)
                         strFileNames = Strip(strFileNames, ".rtf")
 
                         HelpCombo.Items.Add(strFileNames)
@@ -50,7 +50,7 @@ Public Class Help
                 Dim strFileNames As String
                 For Each strFileNames In fileArray
                     If strFileNames <> "" Then
-                        strFileNames = Strip(strFileNames, My.Application.Info.DirectoryPath & "\Help\")
+                        strFileNames = IO.Path.GetFileName(strFileNames)
                         strFileNames = Strip(strFileNames, ".rtf")
 
                         HelpCombo.Items.Add(strFileNames)
