@@ -1,0 +1,55 @@
+' C6 and C7 through the client's own forms in this process (share-file mode).
+Public Class TrayAndEnforcementTests
+
+    Private Shared ReadOnly Property MainFrm As MainFrm
+        Get
+            Return Global.LimitLogins3Client.My.MyProject.Forms.MainFrm
+        End Get
+    End Property
+
+    Private Shared ReadOnly Property Enforcement As Enforcement
+        Get
+            Return Global.LimitLogins3Client.My.MyProject.Forms.Enforcement
+        End Get
+    End Property
+
+    Private Shared Function LoggedInShare(ByVal ParamArray computers() As String) As String
+        Dim share As String = PrepareShare()
+        Directory.CreateDirectory(Path.Combine(share, "Data/Logins/alice"))
+        For Each computer As String In computers
+            File.WriteAllText(Path.Combine(share, "Data/Logins/alice/" & computer & ".lgn"), "Do not delete!")
+        Next
+        MainFrm.ServerShareData.Text = share
+        MainFrm.str39ServerSharePath = share
+        MainFrm.UserNameData.Text = "alice"
+        MainFrm.ComputerNameData.Text = "pc1"
+        Return share
+    End Function
+
+    <Fact>
+    Public Sub TrayLogOffReachesMyOtherComputersOnly()
+        Dim share As String = LoggedInShare("pc1", "pc2")
+        MainFrm.AllOfMyComputersBesidesThisOneToolStripMenuItem4NEW.PerformClick()
+        Assert.False(File.Exists(Path.Combine(share, "Data/Remote/pc1.rmt")))
+        Dim queued As String() = File.ReadAllLines(Path.Combine(share, "Data/Remote/pc2.rmt"))
+        Assert.Equal("LogOff", Crypto.Decrypt(queued(2), RmtKey))
+        Assert.True(File.Exists(Path.Combine(share, "Data/Remote/pc2.one")))
+    End Sub
+
+    <Fact>
+    Public Sub CancelTakesOnlyTheClientPassword()
+        Dim share As String = LoggedInShare("pc2")
+        MainFrm.str68Password = "secret"
+        MainFrm.str3WarningTime = 60
+        Enforcement.Show()
+        Enforcement.SpecialEnforcementLbl.Text = "Startup"
+        Enforcement.PasswordData.Text = "wrong"
+        Enforcement.CancelBtn.PerformClick()
+        Assert.True(Enforcement.Visible)
+        Enforcement.PasswordData.Text = "secret"
+        Enforcement.CancelBtn.PerformClick()
+        Assert.False(Enforcement.Visible)
+        Assert.True(File.Exists(Path.Combine(share, "Data/Logins/alice/pc1.lgn")))
+    End Sub
+
+End Class
