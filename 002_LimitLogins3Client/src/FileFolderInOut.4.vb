@@ -182,6 +182,8 @@ Partial Module FileFolderInOut
                         strPriority += "dbUserGroup=@Group" & intCount & " OR "
                     End If
                 Next
+                ' A user in no group closes the bracket empty.
+                If MainFrm.GroupsBelongingToLst.Items.Count < 2 Then strPriority += "FALSE)"
 
                 strPriority += " OR (dbUserGroup =@UserName AND db1DomainName=@DomainName)"
                 strPriority = "Select dbUserGroup, dbTypeOfUserGroup, db1DomainName, db46Priority FROM clientsettings WHERE " & strPriority

@@ -42,9 +42,9 @@ Friend Module ClientShare
         File.WriteAllLines(Path.Combine(share, "Data/Remote/" & computer & ".one"), {"File Checker File", "From Remote Exe", "AB38X98ASIFJEI3278"})
     End Sub
 
-    Friend Function StartClient(ByVal share As String) As Process
+    Friend Function StartClient(ByVal share As String, Optional ByVal user As String = "alice") As Process
         Dim info As New ProcessStartInfo("mono", """" & Path.Combine(share, "Logins.exe") & """") With {.UseShellExecute = False, .WorkingDirectory = share}
-        info.EnvironmentVariables("USER") = "alice"
+        info.EnvironmentVariables("USER") = user
         info.EnvironmentVariables("STUB_LOG") = Path.Combine(share, "stub.log")
         Return Process.Start(info)
     End Function

@@ -1,0 +1,53 @@
+Imports MySql.Data.MySqlClient
+
+' C1 in database mode: the console's database choice beside Logins.exe on the share (Database.ini,
+' the layout of its .dmn files), the policy a clientsettings row, against the MariaDB the test
+' scripts start (database limitlogins on 127.0.0.1).
+Public Class DatabaseLogonTests
+
+    Private Const Connection As String = "Server=127.0.0.1;Port=3306;Database=limitlogins;User Id=limitlogins;Password=limitlogins"
+
+    Private Shared Function Execute(ByVal sql As String, ByVal ParamArray values() As String) As Object
+        Using cn As New MySqlConnection(Connection), cmd As New MySqlCommand(sql, cn)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            cn.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub LogonOverTheLimitIsRecordedAndEnforced()
+        Dim share As String = PrepareShare()
+        Dim user As String = "u" & Guid.NewGuid().ToString("N").Substring(0, 12)
+        File.WriteAllLines(Path.Combine(share, "Database.ini"), {share, "True", Crypto.Encrypt("127.0.0.1", "SERVER_KEY_PLACEHOLDER"),
+            Crypto.Encrypt("limitlogins", "NAME_KEY_PLACEHOLDER"), Crypto.Encrypt("limitlogins", "USER_KEY_PLACEHOLDER"), Crypto.Encrypt("limitlogins", "PASS_KEY_PLACEHOLDER"), Crypto.Encrypt("MySQL", "TYPE_KEY_PLACEHOLDER")})
+        ' The check boxes are stored as 'True'/'False', as the console stores them.
+        Dim boxes As String() = {"db5EnableSound", "db7LoopSound", "db8TimeResEnabled", "db12SchEnforce", "db14Sunday", "db15Monday", "db16Tuesday", "db17Wednesday", "db18Thursday",
+            "db19Friday", "db20Saturday", "db22DisableClientIcon", "db23ClearConnections", "db24ViewADInfo", "db25SendLogOff", "db26SendShutdown", "db27SendRestart", "db28LockOutScreen",
+            "db33SEmailLogin", "db34SEmailLogOut", "db35SEmailExceeded", "db36SEmailTimeRestriction", "db37SEmailSpecificTime", "db43EnableRemoteCmds", "db45AutomaticRemoteInterval",
+            "db55TimeEnableSoundChk", "db57TimeLoopChk", "db58SchEnableSoundChk", "db60SchLoopChk", "db64ReloadClientSettings", "db65MessageEnabled", "db69WANEnabled",
+            "db70SuspendRemoveConnection", "db71AfterClientAwakesEnforce", "db73RemoteSuspendEnabled", "db74SyncReloads", "db75PoolConnection"}
+        Execute("INSERT INTO clientsettings (dbUserGroup, dbTypeOfUserGroup, db1DomainName, db2LimitOfLogins, db3WarningTime, db4LLEnforcement, db9AmountOfTime, db41DateOfExpire, " &
+                "db44RemoteConnectionInterval, db46Priority, db66ReloadSettingsInterval, db67ClientLanguage, db68Password, " & String.Join(", ", boxes) & ") " &
+                "VALUES (@p0, 'User', 'localhost', '1', '1', 'Force Reboot', '30', @p1, '30', '5', '60', 'English', @p2" & String.Concat(Enumerable.Repeat(", 'False'", boxes.Length)) & ")",
+                user, Crypto.Encrypt(Date.Now.Date.AddDays(30).ToString(), ConsoleKey), Crypto.Encrypt("secret", ConsoleKey))
+        Execute("INSERT INTO computerinfo (ComputerName, UserName, DomainName, SessionID) VALUES ('otherpc', @p0, 'localhost', '1')", user)
+        Dim program As Process = StartClient(share, user)
+        Dim actions As String
+        Try
+            actions = WaitFor(Path.Combine(share, "stub.log"), "shutdown.exe", program)
+        Finally
+            EndClient(program)
+        End Try
+        Dim exceeded As Object = Execute("SELECT COUNT(*) FROM logfiles WHERE User=@p0 AND TypeOfLog='LoginsExceeded'", user)
+        Dim counted As Object = Execute("SELECT COUNT(*) FROM policy WHERE UserName=@p0", user)
+        Execute("DELETE clientsettings, computerinfo, logfiles, policy FROM clientsettings LEFT JOIN computerinfo ON computerinfo.UserName=@p0 LEFT JOIN logfiles ON logfiles.User=@p0 " &
+                "LEFT JOIN policy ON policy.UserName=@p0 WHERE clientsettings.dbUserGroup=@p0", user)
+        Assert.Contains("shutdown.exe /r /f /t 0", actions)
+        Assert.Equal(1L, Convert.ToInt64(exceeded))
+        Assert.Equal(1L, Convert.ToInt64(counted))
+    End Sub
+
+End Class
