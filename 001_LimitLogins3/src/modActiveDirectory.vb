@@ -185,6 +185,8 @@ Module modActiveDirectory
 
         Dim strDomainName As String
         strDomainName = GetDomainName()
+        ' An identity without DOMAIN\ (Mono's) names no domain: the console's own domain is asked.
+        If strDomainName = "" Then strDomainName = Form1.DomainsCombo.Text
 
         Dim userName As Object = GetLoginName()
         Dim boolUserFlag As Boolean = False
