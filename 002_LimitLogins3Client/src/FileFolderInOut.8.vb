@@ -57,7 +57,7 @@ Partial Module FileFolderInOut
                         strDomain = Crypto.Decrypt(strLines(6), RmtKey)
                         ' The share holds the order as sent; the remote table holds it as the
                         ' database writers store it, "Force " in front of all but Unload.
-                        If strOrder <> "Unload" And Not strOrder.StartsWith("Force ") Then strOrder = "Force " & strOrder
+                        If strType = "RemoteEnforcement" And strOrder <> "Unload" And Not strOrder.StartsWith("Force ") Then strOrder = "Force " & strOrder
                     End If
                 End If
             End If
