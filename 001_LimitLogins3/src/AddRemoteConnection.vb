@@ -1,7 +1,7 @@
 Public Class AddRemoteConnection
 
     Private Sub OpenFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles LoadRemoteConnection.FileOk
-
+        RemoteConnectLocationData.Text = LoadRemoteConnection.FileName
     End Sub
 
     Private Sub CancelBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelBtn.Click
