@@ -207,9 +207,8 @@ Partial Module FileFolderInOut
                 conn.Close()
 
             Else
-                ' Every line is decrypted with this key, so it must be the same key used when the
-                ' file was written.
-                Const Pass As String = "ENCRYPTION_KEY_PLACEHOLDER"
+                ' Every line is decrypted with the key SaveSettings writes the file with.
+                Const Pass As String = "YOUR_ENCRYPTION_KEY"
                 ' The path is DirectoryData\Ini\Users\<name>.ini or
                 ' DirectoryData\Ini\Groups\<name>.ini. If the file is missing, an exception is
                 ' thrown and logged, and no field is filled.

@@ -155,7 +155,7 @@ Partial Module FileFolderInOut
                             For Each Found As String In foundFiles
                                 If Found <> "" Then
                                     Dim encFound As String = Found
-                                    Found = Strip(Found, Form1.DirectoryData.Text & "\Data\Logins\" & .Item(c).Text & "\")
+                                    Found = Path.GetFileName(Found)
                                     Found = Strip(Found, ".lgn")
                                     Form1.ComputersLst.Items.Add(Found, 0)
                                     ' Items(q) matches the new item only because the list was

@@ -319,7 +319,7 @@ Partial Public Class Form1
                     ' Each entry is listed by its bare file name: the folder prefix and the .sub
                     ' extension are stripped, so "...\Ini\SubServers\CORP\Branch.sub" shows as
                     ' "Branch".
-                    sfile = Strip(sfile, My.Application.Info.DirectoryPath & "\Ini\SubServers\" & DomainsCombo.Text & "\")
+                    sfile = System.IO.Path.GetFileName(sfile)
                     sfile = Strip(sfile, ".sub")
                     SubServerCmbo.Items.Add(sfile)
                 End If
@@ -340,6 +340,7 @@ Partial Public Class Form1
         GroupsGrp.BackgroundImage = My.Resources.ClickGroupBackground2
         UserNameGrp.BackgroundImage = Nothing
         GroupWillBeSaved.Checked = True
+        SaveBtn.Enabled = SaveToolStripMenuItem.Enabled
         UserNameLst.Items.Clear()
         If SpeedyGroupBtnChk.Checked = False Then
             For Each Group As ListViewItem In GroupsLst.SelectedItems
@@ -349,6 +350,143 @@ Partial Public Class Form1
         If GroupsLst.SelectedItems.Count > 0 Then FileFolderInOut.ClickUserList(False)
         GeneralSystem.RemoveDuplicatesFromListBox(UserNameLst)
         Me.Cursor = Cursors.Default
+    End Sub
+    ''' <summary>
+    ''' Selecting users shows the policy of the one selected and lists their computers.
+    ''' </summary>
+    Private Sub UserNameLst_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles UserNameLst.MouseUp
+        If UserNameLst.SelectedItems.Count > 0 Then
+            Me.Cursor = Cursors.WaitCursor
+            FileFolderInOut.ClickUserList(True)
+            SaveBtn.Enabled = SaveToolStripMenuItem.Enabled
+            Me.Cursor = Cursors.Default
+        End If
+    End Sub
+
+    Private Sub UserNameLst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserNameLst.Click
+        UserNameGrp.BackgroundImage = My.Resources.ClickGroupBackground2
+        GroupsGrp.BackgroundImage = Nothing
+        UserWillBeSaved.Checked = True
+    End Sub
+
+    Private Sub UserNameLst_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserNameLst.SelectedIndexChanged
+        If UserNameLst.SelectedItems.Count = 0 And UserWillBeSaved.Checked = True Then UserData.Text = langNoneSelected
+    End Sub
+
+    Private Sub UserSelectAllBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserSelectAllBtn.Click
+        UserNameLst.Focus()
+        UserNameLst.HideSelection = False
+        For Each User As ListViewItem In UserNameLst.Items
+            User.Selected = True
+        Next
+        UserNameLst_Click(sender, e)
+        UserNameLst_MouseUp(sender, Nothing)
+    End Sub
+
+    Private Sub GroupsFilterCmbo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupsFilterCmbo.SelectedIndexChanged
+        If FinishedLoading = True Then AddGroupsToListView()
+    End Sub
+
+    Private Sub UsersFilterCmbo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UsersFilterCmbo.SelectedIndexChanged
+        If FinishedLoading = True Then RefreshUserListBtn_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Saves the editor's policy for each selected user (or group) and marks it as set.
+    ''' </summary>
+    Private Sub SaveBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveBtn.Click, SaveToolStripMenuItem.Click
+        Dim Selected As ListView = GroupsLst
+        If UserWillBeSaved.Checked = True Then Selected = UserNameLst
+        Me.Cursor = Cursors.WaitCursor
+        For Each Item As ListViewItem In Selected.SelectedItems
+            FileFolderInOut.SaveSettings(Item.Text, UserWillBeSaved.Checked)
+            If Item.Text = "Everyone" Then Item.ImageIndex = 3 Else Item.ImageIndex = 0
+        Next
+        If Selected.SelectedItems.Count = 1 Then FileFolderInOut.ReadClientFile(Selected.SelectedItems(0).Text, UserWillBeSaved.Checked)
+        Me.Cursor = Cursors.Default
+    End Sub
+
+#Region "Enable boxes"
+    Private Sub EnableSoundChk_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnableSoundChk.CheckedChanged
+        For Each Item As Control In New Control() {EnableSoundCmbo, LoopChk, TestBtn, StopSoundBtn, OpenSoundFolderBtn}
+            Item.Enabled = EnableSoundChk.Checked
+        Next
+    End Sub
+
+    Private Sub TimeEnableSoundChk_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimeEnableSoundChk.CheckedChanged
+        For Each Item As Control In New Control() {TimeEnableSoundCmbo, TimeLoopChk, TimeTestBtn, TimeStopSoundBtn, TimeOpenSoundFolderBtn}
+            Item.Enabled = TimeEnableSoundChk.Checked
+        Next
+    End Sub
+
+    Private Sub SchEnableSoundChk_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SchEnableSoundChk.CheckedChanged
+        For Each Item As Control In New Control() {SchEnableSoundCmbo, SchLoopChk, SchTestBtn, SchStopSoundBtn, SchOpenSoundFolderBtn}
+            Item.Enabled = SchEnableSoundChk.Checked
+        Next
+    End Sub
+
+    Private Sub MessageEnableSoundChk_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MessageEnableSoundChk.CheckedChanged
+        For Each Item As Control In New Control() {MessageEnableSoundCmbo, MessageLoopChk, MessageTestBtn, MessageStopSoundBtn, MessageOpenSoundFolderBtn}
+            Item.Enabled = MessageEnableSoundChk.Checked
+        Next
+    End Sub
+
+    Private Sub TimeRestrictionChk_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimeRestrictionChk.CheckedChanged
+        For Each Item As Control In New Control() {TimeRestrictLbl, TimeRestrictionCmbo, SecondsOptn, MinutesOptn, HoursOptn, EnforcementLbl, TimeResEnforceCmbo}
+            Item.Enabled = TimeRestrictionChk.Checked
+        Next
+    End Sub
+
+    Private Sub ScheduleChk_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScheduleChk.CheckedChanged
+        For Each Item As Control In New Control() {ScheduleLbl, ScheduleHrCmbo, ScheduleMinCmbo, ScheduleAmCmbo, SchSundayChk, SchMondayChk, SchTuesdayChk, _
+                SchWednesdayChk, SchThursdayChk, SchFridayChk, SchSaturdayChk, ScheduleEnforcementTypeLbl, ScheduleEnforceCmbo}
+            Item.Enabled = ScheduleChk.Checked
+        Next
+    End Sub
+
+    Private Sub OtherCredentsOptn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OtherCredentsOptn.CheckedChanged
+        UserBoxData.Enabled = OtherCredentsOptn.Checked
+    End Sub
+
+    Private Sub UserBoxData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserBoxData.Click
+        OtherCredentsOptn.Checked = True
+    End Sub
+#End Region
+
+#Region "Sound preview"
+    Private SoundTester As New System.Media.SoundPlayer
+
+    Private Sub TestBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TestBtn.Click
+        Try
+            If System.IO.File.Exists(My.Application.Info.DirectoryPath & "\Sounds\" & EnableSoundCmbo.Text & ".wav") = True Then
+                SoundTester.SoundLocation = My.Application.Info.DirectoryPath & "\Sounds\" & EnableSoundCmbo.Text & ".wav"
+                SoundTester.Load()
+                If LoopChk.Checked = True Then SoundTester.PlayLooping() Else SoundTester.Play()
+            End If
+        Catch ex As Exception
+            FileFolderInOut.WriteErrorLog("Error - Line(" & Err.Erl & ") - Err#(" & Err.Number & ") - " & ex.StackTrace & " - (" & Err.Description & ")")
+        End Try
+    End Sub
+
+    Private Sub StopSoundBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StopSoundBtn.Click
+        SoundTester.Stop()
+    End Sub
+
+    Private Sub OpenSoundFolderBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenSoundFolderBtn.Click
+        GeneralSystem.OpenFolder(My.Application.Info.DirectoryPath & "\Sounds")
+    End Sub
+#End Region
+
+    ''' <summary>
+    ''' Every 90 seconds the count of logged-in computers is read again.
+    ''' </summary>
+    Private Sub RefreshDataTmr_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshDataTmr.Tick
+        If FinishedLoading = False Then Exit Sub
+        If CheckIfDB() = True Then
+            LoggedInUsersData3.Text = MySQLCountRowsInQuery("SELECT * FROM computerinfo WHERE DomainName = '" & MySqlHelper.EscapeString(DomainsCombo.Text) & "'")
+        Else
+            LoggedInUsersData3.Text = CountFiles(DirectoryData.Text & "\Data\ComputerInfo", "*.lgn", False)
+        End If
     End Sub
     Private Sub GroupsLst_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupsLst.SelectedIndexChanged
     End Sub

@@ -182,17 +182,24 @@ Module GeneralSystem
     ''' </summary>
     Public Function DisableFeaturesFromGroupRestrictions(ByVal SecurityLevel As String)
         Dim Feature As Object
-        For Each Feature In SaveFeatures()
-            Feature.Enabled = (SecurityLevel = "Full Control" Or SecurityLevel = "Save Settings Only") And Not Form1.OverCALLimit
-        Next
-        For Each Feature In RemoteFeatures()
-            Feature.Enabled = (SecurityLevel = "Full Control" Or SecurityLevel = "Remote Commands Only")
-        Next
-        For Each Feature In ClearFeatures()
-            Feature.Enabled = (SecurityLevel = "Full Control" Or SecurityLevel = "Clear Connections Only")
-        Next
+        If SecurityLevel = "Full Control" Then Return Nothing
+        If SecurityLevel <> "Save Settings Only" Then
+            For Each Feature In SaveFeatures()
+                Feature.Enabled = False
+            Next
+        End If
+        If SecurityLevel <> "Remote Commands Only" Then
+            For Each Feature In RemoteFeatures()
+                Feature.Enabled = False
+            Next
+        End If
+        If SecurityLevel <> "Clear Connections Only" Then
+            For Each Feature In ClearFeatures()
+                Feature.Enabled = False
+            Next
+        End If
         For Each Feature In AdminFeatures()
-            Feature.Enabled = (SecurityLevel = "Full Control")
+            Feature.Enabled = False
         Next
         Return Nothing
     End Function

@@ -34,6 +34,7 @@ Public Class Wizard
     ''' </summary>
     Private Function SaveServerShare()
         Directory.CreateDirectory(My.Application.Info.DirectoryPath & "\Ini\ServerShares")
+        Directory.CreateDirectory(My.Application.Info.DirectoryPath & "\Ini\Policy")
         Dim Lines As New List(Of String)
         Lines.Add(ShareData.Text)
         Lines.Add(DatabaseChk.Checked)

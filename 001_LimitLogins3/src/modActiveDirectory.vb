@@ -396,15 +396,15 @@ Module modActiveDirectory
                         ' the group's CN, not its account name.
                         .Filter = "(&(ObjectClass=Group)(CN=" & strGroupName & "))"
                     End With
-                    Dim GroupNames As Object = GroupSearch.FindOne.GetDirectoryEntry.Invoke("Members", Nothing)
+                    Dim GroupNames As Object = GroupSearch.FindOne.GetDirectoryEntry.Properties("member")
                     For Each UserEntry As Object In DirectCast(GroupNames, IEnumerable)
 
-                        Dim UsersEntry As New DirectoryEntry(UserEntry)
+                        Dim UsersEntry As New DirectoryEntry("LDAP://" & strDomain & "/" & CStr(UserEntry))
 
                         If Form1.SearchUsersBtn.Checked = True Then
                             ' The search matches the member object's Name, while the list shows
                             ' sAMAccountName, so the two can differ.
-                            If LCase(UserEntry.Name).Contains(LCase(Form1.UserSearchTxt.Text)) Then
+                            If LCase(UsersEntry.Name).Contains(LCase(Form1.UserSearchTxt.Text)) Then
 
 
                                 If MySQLCountRowsInQuery("SELECT * FROM clientsettings WHERE dbUserGroup = '" & EscapeSql(LCase(UsersEntry.Properties("sAMAccountName").Value)) & "' AND dbTypeOfUserGroup = 'User' AND db1DomainName = '" & EscapeSql(Form1.DomainsCombo.Text) & "'") > 0 Then
@@ -546,13 +546,13 @@ Module modActiveDirectory
                         .SearchRoot = GroupEntry
                         .Filter = "(&(ObjectClass=Group)(CN=" & strGroupName & "))"
                     End With
-                    Dim GroupNames As Object = GroupSearch.FindOne.GetDirectoryEntry.Invoke("Members", Nothing)
+                    Dim GroupNames As Object = GroupSearch.FindOne.GetDirectoryEntry.Properties("member")
                     For Each UserEntry As Object In DirectCast(GroupNames, IEnumerable)
 
-                        Dim UsersEntry As New DirectoryEntry(UserEntry)
+                        Dim UsersEntry As New DirectoryEntry("LDAP://" & strDomain & "/" & CStr(UserEntry))
 
                         If Form1.SearchUsersBtn.Checked = True Then
-                            If LCase(UserEntry.Name).Contains(LCase(Form1.UserSearchTxt.Text)) Then
+                            If LCase(UsersEntry.Name).Contains(LCase(Form1.UserSearchTxt.Text)) Then
 
                                 If IO.File.Exists(Form1.DirectoryData.Text & "\Ini\Users\" & LCase(UsersEntry.Properties("sAMAccountName").Value) & ".ini") Then
                                     If Form1.UsersFilterCmbo.SelectedIndex = 0 Or Form1.UsersFilterCmbo.SelectedIndex = 1 Then

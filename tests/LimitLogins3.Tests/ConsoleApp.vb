@@ -14,8 +14,9 @@ Public Module ConsoleApp
         folder = Path.Combine(Path.GetTempPath(), "ll3-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         Dim bin As String = Path.GetDirectoryName(New Uri(GetType(ConsoleApp).Assembly.CodeBase).LocalPath)
-        For Each f As String In Directory.GetFiles(bin)
-            File.Copy(f, Path.Combine(folder, Path.GetFileName(f)))
+        For Each f As String In Directory.GetFiles(bin, "*", SearchOption.AllDirectories)
+            Directory.CreateDirectory(Path.GetDirectoryName(folder & f.Substring(bin.Length)))
+            File.Copy(f, folder & f.Substring(bin.Length))
         Next
         Dim domain As AppDomain = AppDomain.CreateDomain(folder, Nothing, New AppDomainSetup With {.ApplicationBase = folder & "/"})
         Return domain.CreateInstanceAndUnwrap(GetType(T).Assembly.FullName, GetType(T).FullName)
@@ -27,6 +28,44 @@ Public Module ConsoleApp
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         Loop
+    End Sub
+
+    ' A first run the way its user does it: the licence gate, Trial, and the wizard with a share.
+    ' Returns Form1. The files the build lays beside the console for the share get stand-ins.
+    Public Function FirstRun(ByVal share As String, ByVal domainName As String) As LimitLogins3.Form1
+        Dim appDir As String = AppDomain.CurrentDomain.BaseDirectory
+        Directory.CreateDirectory(appDir & "ClientInstallFiles")
+        For Each f As String In {"RunLogins.exe", "Logins.exe", "SendEmail.exe", "MySql.Data.dll"}
+            If Not File.Exists(appDir & "ClientInstallFiles/" & f) Then File.WriteAllText(appDir & "ClientInstallFiles/" & f, "")
+        Next
+        Registry.LocalMachine.CreateSubKey(LicenceKey).DeleteValue("L-Int4", False)
+        Dim gate As New LimitLogins3.StarterForm
+        gate.Show()
+        Wait()
+        OpenForm(Of LimitLogins3.Register)().TrialBtn.PerformClick()
+        Wait()
+        Dim wiz As LimitLogins3.Wizard = OpenForm(Of LimitLogins3.Wizard)()
+        wiz.DomainData.Text = domainName
+        wiz.ShareData.Text = share
+        wiz.WizardPasswordData.Text = "secret"
+        wiz.FinishBtn.PerformClick()
+        Wait(2000)
+        Return OpenForm(Of LimitLogins3.Form1)()
+    End Function
+
+    ' Opens the wizard from Form1's Edit menu and saves the test database (scripts/mariadb.sh).
+    Public Sub UseDatabase(ByVal main As LimitLogins3.Form1)
+        main.SetupWizardToolStripMenuItem.PerformClick()
+        Wait()
+        Dim wiz As LimitLogins3.Wizard = OpenForm(Of LimitLogins3.Wizard)()
+        wiz.DatabaseChk.Checked = True
+        wiz.DBServerIP.Text = "localhost"
+        wiz.DBName.Text = "limitlogins"
+        wiz.DBUser.Text = "limitlogins"
+        wiz.DBPass.Text = "limitlogins"
+        wiz.DBSaveBtn.PerformClick()
+        wiz.CancelBtn.PerformClick()
+        Wait()
     End Sub
 
     ' The program's default instance of a form that is open.

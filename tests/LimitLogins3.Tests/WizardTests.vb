@@ -5,47 +5,15 @@ Imports LimitLogins3
 Public Class WizardTests
     Inherits MarshalByRefObject
 
-    Private Shared ReadOnly AppDir As String = AppDomain.CurrentDomain.BaseDirectory
-
     ' In the program's domain.
     Public Function SetUp(ByVal share As String, ByVal domainName As String) As String()
-        ' The files the build lays beside the console for the share (stand-ins) and its sound.
-        Directory.CreateDirectory(AppDir & "ClientInstallFiles")
-        Directory.CreateDirectory(AppDir & "Sounds")
-        For Each f As String In {"ClientInstallFiles/RunLogins.exe", "ClientInstallFiles/Logins.exe", "ClientInstallFiles/SendEmail.exe", "ClientInstallFiles/MySql.Data.dll", "Sounds/ToneDefault.wav"}
-            If Not File.Exists(AppDir & f) Then File.WriteAllText(AppDir & f, "")
-        Next
-        Registry.LocalMachine.CreateSubKey(LicenceKey).DeleteValue("L-Int4", False)
-        Dim gate As New StarterForm
-        gate.Show()
-        Wait()
-        OpenForm(Of Register)().TrialBtn.PerformClick()
-        Wait()
-        Dim wiz As Wizard = OpenForm(Of Wizard)()
-        wiz.DomainData.Text = domainName
-        wiz.ShareData.Text = share
-        wiz.WizardPasswordData.Text = "secret"
-        wiz.FinishBtn.PerformClick()
-        Wait(2000)
-        Dim main As Form1 = OpenForm(Of Form1)()
-        Dim shareMode() As String = {File.ReadAllText(AppDir & "Domains.ini").Trim, main.Visible, main.DomainsCombo.Text, main.DirectoryData.Text, CheckIfDB(), _
+        Dim appDir As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim main As Form1 = FirstRun(share, domainName)
+        Dim shareMode() As String = {File.ReadAllText(appDir & "Domains.ini").Trim, main.Visible, main.DomainsCombo.Text, main.DirectoryData.Text, CheckIfDB(), _
             Directory.Exists(share & "/Data/Policy"), Crypto.Decrypt(ReadLine(share & "/dmn-setup.dmn", 1), "ENCRYPTION_KEY_PLACEHOLDER"), _
-            Crypto.Decrypt(ReadLine(AppDir & "Ini/Preferences.ini", 2), "ENCRYPTION_KEY_PLACEHOLDER")}
-
-        main.SetupWizardToolStripMenuItem.PerformClick()
-        Wait()
-        wiz = OpenForm(Of Wizard)()
-        wiz.DatabaseChk.Checked = True
-        wiz.DBServerIP.Text = "localhost"
-        wiz.DBName.Text = "limitlogins"
-        wiz.DBUser.Text = "limitlogins"
-        wiz.DBPass.Text = "limitlogins"
-        wiz.DBSaveBtn.PerformClick()
-        wiz.CancelBtn.PerformClick()
-        Wait()
+            Crypto.Decrypt(ReadLine(appDir & "Ini/Preferences.ini", 2), "ENCRYPTION_KEY_PLACEHOLDER")}
+        UseDatabase(main)
         Dim dbMode() As String = {CheckIfDB(), main.DatabaseInfoLbl.Text, MySQL.MySQLCountRowsInQuery("SHOW TABLES") > 0}
-        main.Dispose()
-        gate.Dispose()
         Return shareMode.Concat(dbMode).ToArray
     End Function
 

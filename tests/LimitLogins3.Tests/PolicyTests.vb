@@ -1,0 +1,44 @@
+Imports System.Windows.Forms
+Imports LimitLogins3
+
+' A4-A6: the directory's groups and a group's members are listed, and a policy saved for a user
+' reads back into the editor, in share mode and then in database mode.
+Public Class PolicyTests
+    Inherits MarshalByRefObject
+
+    ' Saves limit 3 / Reboot for the selected entry, resets the editor, selects it again.
+    Private Function SaveAndReadBack(ByVal main As Form1, ByVal list As ListView, ByVal name As String) As String
+        Dim entry As ListViewItem = list.FindItemWithText(name)
+        entry.Selected = True
+        If list Is main.UserNameLst Then main.UserWillBeSaved.Checked = True Else main.GroupWillBeSaved.Checked = True
+        main.LimitOfLoginsCmbo.Text = "3"
+        main.RebootOptn.Checked = True
+        main.SaveBtn.PerformClick()
+        main.LimitOfLoginsCmbo.Text = "1"
+        main.LogOffOptn.Checked = True
+        FileFolderInOut.ClickUserList(list Is main.UserNameLst)
+        Return main.UserData.Text & " " & main.LimitOfLoginsCmbo.Text & " " & main.RebootOptn.Checked & " " & entry.ImageIndex
+    End Function
+
+    Public Function Run(ByVal share As String) As String()
+        Dim main As Form1 = FirstRun(share, "localhost")
+        main.ADAccessCmbo.SelectedItem = main.ADAccessCmbo.Items(1)
+        Dim groups As String = String.Join(",", main.GroupsLst.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        main.GroupsLst.FindItemWithText("sales").Selected = True
+        main.GroupWillBeSaved.Checked = True
+        FileFolderInOut.ClickUserList(False)
+        GetGroupUsers("localhost", "sales")
+        Dim members As String = String.Join(",", main.UserNameLst.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        Dim seen As New List(Of String) From {groups, members, SaveAndReadBack(main, main.UserNameLst, "bob")}
+        UseDatabase(main)
+        seen.Add(SaveAndReadBack(main, main.GroupsLst, "sales"))
+        Return seen.ToArray
+    End Function
+
+    <Fact>
+    Public Sub PolicySavedForUserAndGroupReadsBack()
+        Dim folder As String = Nothing
+        Dim seen() As String = Start(Of PolicyTests)(folder).Run(Path.Combine(folder, "share"))
+        Assert.Equal({"accounting,domain admins,Everyone,helpdesk,sales", "alice,bob", "bob 3 True 0", "sales 3 True 0"}, seen)
+    End Sub
+End Class
