@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports LimitLogins3
 
 ' A4-A6: the directory's groups and a group's members are listed, and a policy saved for a user
-' reads back into the editor, in share mode and then in database mode.
+' reads back into the editor, in share mode and then in database mode; defaults and copy/paste.
 Public Class PolicyTests
     Inherits MarshalByRefObject
 
@@ -30,6 +30,19 @@ Public Class PolicyTests
         GetGroupUsers("localhost", "sales")
         Dim members As String = String.Join(",", main.UserNameLst.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
         Dim seen As New List(Of String) From {groups, members, SaveAndReadBack(main, main.UserNameLst, "bob")}
+        ' bob's policy becomes the default and is copied onto alice, who has none.
+        main.SaveAsDefaultSettingsToolStripMenuItem.PerformClick()
+        main.CopyUserSettings.PerformClick()
+        main.UserNameLst.FindItemWithText("bob").Selected = False
+        main.UserNameLst.FindItemWithText("alice").Selected = True
+        main.LimitOfLoginsCmbo.Text = "1"
+        FileFolderInOut.ClickUserList(True)
+        Dim defaulted As String = main.LimitOfLoginsCmbo.Text
+        main.LimitOfLoginsCmbo.Text = "1"
+        main.PasteUserSettings.PerformClick()
+        main.LimitOfLoginsCmbo.Text = "1"
+        FileFolderInOut.ClickUserList(True)
+        seen.Add(defaulted & " " & main.LimitOfLoginsCmbo.Text & " " & File.Exists(share & "/Ini/Users/alice.ini"))
         UseDatabase(main)
         seen.Add(SaveAndReadBack(main, main.GroupsLst, "sales"))
         Return seen.ToArray
@@ -39,6 +52,6 @@ Public Class PolicyTests
     Public Sub PolicySavedForUserAndGroupReadsBack()
         Dim folder As String = Nothing
         Dim seen() As String = Start(Of PolicyTests)(folder).Run(Path.Combine(folder, "share"))
-        Assert.Equal({"accounting,domain admins,Everyone,helpdesk,sales", "alice,bob", "bob 3 True 0", "sales 3 True 0"}, seen)
+        Assert.Equal({"accounting,domain admins,Everyone,helpdesk,sales", "alice,bob", "bob 3 True 0", "3 3 True", "sales 3 True 0"}, seen)
     End Sub
 End Class
