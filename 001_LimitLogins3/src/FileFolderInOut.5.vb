@@ -119,9 +119,9 @@ Partial Module FileFolderInOut
             End If
 
         Else
-            ' For example, domain "CORP" with sub-server "SRV2" reads Ini\CORP\SRV2.dmn.
-            If File.Exists(My.Application.Info.DirectoryPath + "\Ini\" + Form1.DomainsCombo.Text + "\" + Form1.SubServerCmbo.Text + ".dmn") Then
-                If ReadLine(My.Application.Info.DirectoryPath + "\Ini\" + Form1.DomainsCombo.Text + "\" + Form1.SubServerCmbo.Text + ".dmn", 2) = "True" Then
+            ' For example, domain "CORP" with sub-server "SRV2" reads Ini\SubServers\CORP\SRV2.sub (AddSubServer).
+            If File.Exists(My.Application.Info.DirectoryPath + "\Ini\SubServers\" + Form1.DomainsCombo.Text + "\" + Form1.SubServerCmbo.Text + ".sub") Then
+                If ReadLine(My.Application.Info.DirectoryPath + "\Ini\SubServers\" + Form1.DomainsCombo.Text + "\" + Form1.SubServerCmbo.Text + ".sub", 2) = "True" Then
                     Form1.PictureBox12.Image = My.Resources.Database32px
                     Form1.DirectoryLbl.Text = "Sub-Server Database"
                     Form1.dbGlobalIsSet = False
@@ -130,7 +130,7 @@ Partial Module FileFolderInOut
                     Form1.dbFileshareIsSet = False
 
                     Dim countit As Integer = 0
-                    Dim globaldb As New StreamReader(My.Application.Info.DirectoryPath + "\Ini\" + Form1.DomainsCombo.Text + "\" + Form1.SubServerCmbo.Text + ".dmn")
+                    Dim globaldb As New StreamReader(My.Application.Info.DirectoryPath + "\Ini\SubServers\" + Form1.DomainsCombo.Text + "\" + Form1.SubServerCmbo.Text + ".sub")
 
                     Dim lineIn = globaldb.ReadLine()
                     While lineIn IsNot Nothing

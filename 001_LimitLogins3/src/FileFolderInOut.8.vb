@@ -112,4 +112,61 @@ EndEnforcementCommand:
 
     End Function
 
+    ''' <summary>
+    ''' Queues the file in RemoteExecuteData to run on each selected computer, as the account on
+    ''' the form when RunAsAdminOptn is checked. The client's RemoteExeFile reads a remote row of
+    ''' type RemoteExecute (AdminPass encrypted with the .rmt key), or computer.rmt beside its .one
+    ''' marker: marker, "Remote Execute", file, run-as flag, user, password, domain.
+    ''' </summary>
+    Public Function CreateRemoteExecute()
+        Dim outPutFile
+        Dim AdminName As String = GetUserName("", "")
+        Dim RunAs As Boolean = Form1.RunAsAdminOptn.Checked
+        Dim RunAsUser As String = IIf(RunAs, Form1.RemoteUserData.Text, "")
+        Dim RunAsPass As String = IIf(RunAs, Form1.RemotePassData.Text, "")
+        Dim RunAsDomain As String = IIf(RunAs, Form1.RemoteDomainData.Text, "")
+
+        Try
+            If Form1.ComputersLst.SelectedItems.Count < 1 Then
+                MsgBox("You must select at least 1 computer from the list in order to send a remote command.", MsgBoxStyle.Information, "Please selected at least one computer")
+                Return Nothing
+            End If
+            For Each Id As ListViewItem In Form1.ComputersLst.SelectedItems
+                If CheckIfDB() = True Then
+                    ' One RemoteExecute row per computer and domain, like RemoteEnforcement.
+                    Using cn As New MySqlConnection(LoadDBSettings())
+                        Dim cmd As New MySqlCommand("DELETE FROM remote WHERE ComputerName=@Computer AND DomainName=@Domain AND TypeOfRemote='RemoteExecute'; " & _
+                            "INSERT INTO remote VALUES (null,@Computer,@User,@Domain,'RemoteExecute',@File,@RunAs,@AdminUser,@AdminPass,@AdminDomain,@Date,'NA')", cn)
+                        cmd.Parameters.AddWithValue("@Computer", Id.Text)
+                        cmd.Parameters.AddWithValue("@User", AdminName)
+                        cmd.Parameters.AddWithValue("@Domain", Form1.DomainsCombo.Text)
+                        cmd.Parameters.AddWithValue("@File", Form1.RemoteExecuteData.Text)
+                        cmd.Parameters.AddWithValue("@RunAs", CStr(RunAs))
+                        cmd.Parameters.AddWithValue("@AdminUser", RunAsUser)
+                        cmd.Parameters.AddWithValue("@AdminPass", Encrypt(RunAsPass, "jarkj;8923#$98234skdbfamjknh"))
+                        cmd.Parameters.AddWithValue("@AdminDomain", RunAsDomain)
+                        cmd.Parameters.AddWithValue("@Date", DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss"))
+                        cn.Open()
+                        cmd.ExecuteNonQuery()
+                    End Using
+                Else
+                    outPutFile = New StreamWriter(Form1.DirectoryData.Text + "\Data\Remote\" & Id.Text & ".rmt")
+                    For Each strLine As String In New String() {"M329J20218KWOIDJFEIWTL", "Remote Execute", Form1.RemoteExecuteData.Text, CStr(RunAs), RunAsUser, RunAsPass, RunAsDomain}
+                        outPutFile.WriteLine(Encrypt(strLine, "jarkj;8923#$98234skdbfamjknh"))
+                    Next
+                    outPutFile.Close()
+
+                    outPutFile = New StreamWriter(Form1.DirectoryData.Text + "\Data\Remote\" & Id.Text & ".one")
+                    outPutFile.WriteLine("File Checker File")
+                    outPutFile.WriteLine("From Remote Exe")
+                    outPutFile.WriteLine("AB38X98ASIFJEI3278")
+                    outPutFile.Close()
+                End If
+            Next
+        Catch ex As Exception
+            WriteErrorLog("Error - Line(" & Err.Erl & ") - Err#(" & Err.Number & ") - " & ex.StackTrace & " - (" & Err.Description & ")")
+        End Try
+        Return Nothing
+    End Function
+
 End Module

@@ -243,22 +243,22 @@ Partial Public Class Form1
 
     Private Sub LogList_ColumnClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles LogList.ColumnClick
 
-        ' Columns 2 and 3 sort as dates and column 4 as a number; the rest sort as text. A click
-        ' on any column past 5 leaves the current sorter in place. The list's current Sorting
-        ' value is passed on each click.
+        ' Columns 3 (Time) and 4 (Date) sort as dates and column 5 (Login Code) as a number, as
+        ' their Tags name; the rest sort as text. A click on any column past 5 leaves the current
+        ' sorter in place. The list's current Sorting value is passed on each click.
         Select Case e.Column
             Case 0
                 LogList.ListViewItemSorter = New CLvwSorter(e.Column, CLvwSorter.colType.eAlphaNumeric, LogList.Sorting)
             Case 1
                 LogList.ListViewItemSorter = New CLvwSorter(e.Column, CLvwSorter.colType.eAlphaNumeric, LogList.Sorting)
             Case 2
-                LogList.ListViewItemSorter = New CLvwSorter(e.Column, CLvwSorter.colType.eDate, LogList.Sorting)
+                LogList.ListViewItemSorter = New CLvwSorter(e.Column, CLvwSorter.colType.eAlphaNumeric, LogList.Sorting)
             Case 3
                 LogList.ListViewItemSorter = New CLvwSorter(e.Column, CLvwSorter.colType.eDate, LogList.Sorting)
             Case 4
-                LogList.ListViewItemSorter = New CLvwSorter(e.Column, CLvwSorter.colType.eNumeric, LogList.Sorting)
+                LogList.ListViewItemSorter = New CLvwSorter(e.Column, CLvwSorter.colType.eDate, LogList.Sorting)
             Case 5
-                LogList.ListViewItemSorter = New CLvwSorter(e.Column, CLvwSorter.colType.eAlphaNumeric, LogList.Sorting)
+                LogList.ListViewItemSorter = New CLvwSorter(e.Column, CLvwSorter.colType.eNumeric, LogList.Sorting)
         End Select
     End Sub
 
@@ -380,7 +380,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub LoadComputerInfoBtn2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LoadComputerInfoBtn2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadComputerInfoBtn.Click
         Me.Cursor = Cursors.WaitCursor
         FileFolderInOut.ClickComputerList()
         Me.Cursor = Cursors.Default

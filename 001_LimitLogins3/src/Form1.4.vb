@@ -82,7 +82,7 @@ Partial Public Class Form1
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ExportComputerInfoBtn_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportComputerInfoBtn.Click
+    Private Sub ExportComputerInfoBtn_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportComputerInfoBtn.Click, InfoExportBtn.Click
 
         Try
             Dim oSave As New SaveFileDialog
@@ -123,6 +123,31 @@ Partial Public Class Form1
 
     Private Sub RemoveComputerConnectionBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveComputerConnectionBtn.Click
         RemoveComputerConnection1()
+    End Sub
+
+    ' The orders are the client Enforcement form's own: LogOff, Reboot, PowerOff and Unload.
+    Private Sub RemoteLogoutBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoteLogoutBtn.Click
+        CreateRemoteEnforcement("LogOff")
+    End Sub
+
+    Private Sub RemoteRestartBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoteRestartBtn.Click
+        CreateRemoteEnforcement("Reboot")
+    End Sub
+
+    Private Sub RemoteShutdownBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoteShutdownBtn.Click
+        CreateRemoteEnforcement("PowerOff")
+    End Sub
+
+    Private Sub RemoteUnloadBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoteUnloadBtn.Click
+        CreateRemoteEnforcement("Unload")
+    End Sub
+
+    Private Sub SendMessageCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SendMessageCmd.Click
+        CreateMessage()
+    End Sub
+
+    Private Sub ExecuteACmdBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExecuteACmdBtn.Click
+        CreateRemoteExecute()
     End Sub
 
     Private Sub Form1_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
@@ -392,7 +417,23 @@ Partial Public Class Form1
     Private Sub DeleteSelectedLogFilesBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteSelectedLogFilesBtn.Click
 
         If MsgBox("Are you sure you want to delete the selected log files?", 3, "Are you sure") = vbYes Then
+            ' A row is matched on its eight shown columns (logfiles in list order); LIMIT 1 deletes
+            ' one of identical rows per selected row.
+            Dim LogColumns() As String = {"User", "Computer", "Domain", "Time", "Date", "LoginCode", "TypeOfLog", "PolicyApplied"}
             For y = 0 To LogList.Items.Count - 1
+                If LogList.Items(y).Selected Then
+                    Using cn As New MySqlConnection(LoadDBSettings())
+                        Dim cmd As New MySqlCommand("DELETE FROM logfiles WHERE " & String.Join(" AND ", LogColumns.Select(Function(c) c & "=@" & c)) & " LIMIT 1", cn)
+                        For c As Integer = 0 To LogColumns.Length - 1
+                            cmd.Parameters.AddWithValue("@" & LogColumns(c), LogList.Items(y).SubItems(c).Text)
+                        Next
+                        cn.Open()
+                        cmd.ExecuteNonQuery()
+                    End Using
+                End If
+            Next
+            For Each LogItem As ListViewItem In LogList.Items.Cast(Of ListViewItem).Where(Function(i) i.Selected).ToList
+                LogItem.Remove()
             Next
         End If
     End Sub
