@@ -182,24 +182,17 @@ Module GeneralSystem
     ''' </summary>
     Public Function DisableFeaturesFromGroupRestrictions(ByVal SecurityLevel As String)
         Dim Feature As Object
-        If SecurityLevel = "Full Control" Then Return Nothing
-        If SecurityLevel <> "Save Settings Only" Then
-            For Each Feature In SaveFeatures()
-                Feature.Enabled = False
-            Next
-        End If
-        If SecurityLevel <> "Remote Commands Only" Then
-            For Each Feature In RemoteFeatures()
-                Feature.Enabled = False
-            Next
-        End If
-        If SecurityLevel <> "Clear Connections Only" Then
-            For Each Feature In ClearFeatures()
-                Feature.Enabled = False
-            Next
-        End If
+        For Each Feature In SaveFeatures()
+            Feature.Enabled = (SecurityLevel = "Full Control" Or SecurityLevel = "Save Settings Only") And Not Form1.OverCALLimit
+        Next
+        For Each Feature In RemoteFeatures()
+            Feature.Enabled = (SecurityLevel = "Full Control" Or SecurityLevel = "Remote Commands Only")
+        Next
+        For Each Feature In ClearFeatures()
+            Feature.Enabled = (SecurityLevel = "Full Control" Or SecurityLevel = "Clear Connections Only")
+        Next
         For Each Feature In AdminFeatures()
-            Feature.Enabled = False
+            Feature.Enabled = (SecurityLevel = "Full Control")
         Next
         Return Nothing
     End Function
