@@ -13,6 +13,8 @@ Public Module ConsoleApp
     Public Function Start(Of T)(ByRef folder As String) As T
         folder = Path.Combine(Path.GetTempPath(), "ll3-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
+        Dim copy As String = folder
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Directory.Delete(copy, True)
         Dim bin As String = Path.GetDirectoryName(New Uri(GetType(ConsoleApp).Assembly.CodeBase).LocalPath)
         For Each f As String In Directory.GetFiles(bin, "*", SearchOption.AllDirectories)
             Directory.CreateDirectory(Path.GetDirectoryName(folder & f.Substring(bin.Length)))
