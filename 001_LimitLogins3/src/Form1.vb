@@ -341,6 +341,8 @@ Partial Public Class Form1
         UserNameGrp.BackgroundImage = Nothing
         GroupWillBeSaved.Checked = True
         SaveBtn.Enabled = SaveToolStripMenuItem.Enabled
+        ' As in SelectAllGroupBtn, a lookup that fails for one group does not stop the others.
+        On Error Resume Next
         UserNameLst.Items.Clear()
         If SpeedyGroupBtnChk.Checked = False Then
             For Each Group As ListViewItem In GroupsLst.SelectedItems
