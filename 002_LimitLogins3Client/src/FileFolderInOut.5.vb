@@ -62,12 +62,6 @@ Partial Module FileFolderInOut
                 drCompNames.Close()
                 cnCompNames.Close()
 
-                ' LoggingOut is set whenever this branch gets this far, whether or not a message
-                ' is shown, except while hibernation has started.
-                If MainFrm.HibernationStarted = False Then
-                    MainFrm.LoggingOut = True
-                End If
-
                 ' The rows are deleted before the message is shown, so each message is consumed
                 ' once even if showing it fails later. This removes every RemoteMessage row for
                 ' this computer and domain, including rows read before the last one. If() turns

@@ -69,6 +69,11 @@ Partial Module FileFolderInOut
                     Application.Exit()
                     Return Nothing
                 End If
+                ' A logout is in progress, so the reload timer stops adding this login back,
+                ' except while hibernation has started.
+                If MainFrm.HibernationStarted = False Then
+                    MainFrm.LoggingOut = True
+                End If
                 Enforcement.Show()
                 Enforcement.SpecialEnforcementLbl.Text = strOrder
             ElseIf strType = "RemoteExecute" Then

@@ -17,22 +17,36 @@ Public Class DatabaseLogonTests
         End Using
     End Function
 
-    <Fact>
-    Public Sub LogonOverTheLimitIsRecordedAndEnforced()
-        Dim share As String = PrepareShare()
+    ' A share whose Database.ini points at the database, and a user policy row (limit 1, action
+    ' Force Reboot, one-second warning) for a new user, whose name is returned; True switches on
+    ' remote commands every second and the reload every two seconds.
+    Private Shared Function PrepareDatabaseShare(ByRef share As String, ByVal polling As Boolean) As String
+        share = PrepareShare()
         Dim user As String = "u" & Guid.NewGuid().ToString("N").Substring(0, 12)
         File.WriteAllLines(Path.Combine(share, "Database.ini"), {share, "True", Crypto.Encrypt("127.0.0.1", "SERVER_KEY_PLACEHOLDER"),
             Crypto.Encrypt("limitlogins", "NAME_KEY_PLACEHOLDER"), Crypto.Encrypt("limitlogins", "USER_KEY_PLACEHOLDER"), Crypto.Encrypt("limitlogins", "PASS_KEY_PLACEHOLDER"), Crypto.Encrypt("MySQL", "TYPE_KEY_PLACEHOLDER")})
         ' The check boxes are stored as 'True'/'False', as the console stores them.
         Dim boxes As String() = {"db5EnableSound", "db7LoopSound", "db8TimeResEnabled", "db12SchEnforce", "db14Sunday", "db15Monday", "db16Tuesday", "db17Wednesday", "db18Thursday",
             "db19Friday", "db20Saturday", "db22DisableClientIcon", "db23ClearConnections", "db24ViewADInfo", "db25SendLogOff", "db26SendShutdown", "db27SendRestart", "db28LockOutScreen",
-            "db33SEmailLogin", "db34SEmailLogOut", "db35SEmailExceeded", "db36SEmailTimeRestriction", "db37SEmailSpecificTime", "db43EnableRemoteCmds", "db45AutomaticRemoteInterval",
-            "db55TimeEnableSoundChk", "db57TimeLoopChk", "db58SchEnableSoundChk", "db60SchLoopChk", "db64ReloadClientSettings", "db65MessageEnabled", "db69WANEnabled",
+            "db33SEmailLogin", "db34SEmailLogOut", "db35SEmailExceeded", "db36SEmailTimeRestriction", "db37SEmailSpecificTime", "db45AutomaticRemoteInterval",
+            "db55TimeEnableSoundChk", "db57TimeLoopChk", "db58SchEnableSoundChk", "db60SchLoopChk", "db69WANEnabled",
             "db70SuspendRemoveConnection", "db71AfterClientAwakesEnforce", "db73RemoteSuspendEnabled", "db74SyncReloads", "db75PoolConnection"}
         Execute("INSERT INTO clientsettings (dbUserGroup, dbTypeOfUserGroup, db1DomainName, db2LimitOfLogins, db3WarningTime, db4LLEnforcement, db9AmountOfTime, db41DateOfExpire, " &
-                "db44RemoteConnectionInterval, db46Priority, db66ReloadSettingsInterval, db67ClientLanguage, db68Password, " & String.Join(", ", boxes) & ") " &
-                "VALUES (@p0, 'User', 'localhost', '1', '1', 'Force Reboot', '30', @p1, '30', '5', '60', 'English', @p2" & String.Concat(Enumerable.Repeat(", 'False'", boxes.Length)) & ")",
-                user, Crypto.Encrypt(Date.Now.Date.AddDays(30).ToString(), ConsoleKey), Crypto.Encrypt("secret", ConsoleKey))
+                "db44RemoteConnectionInterval, db46Priority, db66ReloadSettingsInterval, db67ClientLanguage, db68Password, db43EnableRemoteCmds, db64ReloadClientSettings, db65MessageEnabled, " & String.Join(", ", boxes) & ") " &
+                "VALUES (@p0, 'User', 'localhost', '1', '1', 'Force Reboot', '30', @p1, '1', '5', '2', 'English', @p2, @p3, @p3, @p3" & String.Concat(Enumerable.Repeat(", 'False'", boxes.Length)) & ")",
+                user, Crypto.Encrypt(Date.Now.Date.AddDays(30).ToString(), ConsoleKey), Crypto.Encrypt("secret", ConsoleKey), polling.ToString())
+        Return user
+    End Function
+
+    Private Shared Sub RemoveRows(ByVal user As String)
+        Execute("DELETE clientsettings, computerinfo, logfiles, policy FROM clientsettings LEFT JOIN computerinfo ON computerinfo.UserName=@p0 LEFT JOIN logfiles ON logfiles.User=@p0 " &
+                "LEFT JOIN policy ON policy.UserName=@p0 WHERE clientsettings.dbUserGroup=@p0", user)
+    End Sub
+
+    <Fact>
+    Public Sub LogonOverTheLimitIsRecordedAndEnforced()
+        Dim share As String = Nothing
+        Dim user As String = PrepareDatabaseShare(share, False)
         Execute("INSERT INTO computerinfo (ComputerName, UserName, DomainName, SessionID) VALUES ('otherpc', @p0, 'localhost', '1')", user)
         Dim program As Process = StartClient(share, user)
         Dim actions As String
@@ -43,11 +57,33 @@ Public Class DatabaseLogonTests
         End Try
         Dim exceeded As Object = Execute("SELECT COUNT(*) FROM logfiles WHERE User=@p0 AND TypeOfLog='LoginsExceeded'", user)
         Dim counted As Object = Execute("SELECT COUNT(*) FROM policy WHERE UserName=@p0", user)
-        Execute("DELETE clientsettings, computerinfo, logfiles, policy FROM clientsettings LEFT JOIN computerinfo ON computerinfo.UserName=@p0 LEFT JOIN logfiles ON logfiles.User=@p0 " &
-                "LEFT JOIN policy ON policy.UserName=@p0 WHERE clientsettings.dbUserGroup=@p0", user)
+        RemoveRows(user)
         Assert.Contains("shutdown.exe /r /f /t 0", actions)
         Assert.Equal(1L, Convert.ToInt64(exceeded))
         Assert.Equal(1L, Convert.ToInt64(counted))
+    End Sub
+
+    ' C4 with the remote poll running: the login row keeps checking in.
+    <Fact>
+    Public Sub LoginKeepsCheckingIn()
+        Dim share As String = Nothing
+        Dim user As String = PrepareDatabaseShare(share, True)
+        Dim program As Process = StartClient(share, user)
+        Dim first As Object = Nothing
+        Dim latest As Object = Nothing
+        Try
+            For waited As Integer = 0 To 30000 Step 500
+                latest = Execute("SELECT CurrentCheckinTime FROM computerinfo WHERE UserName=@p0", user)
+                If first Is Nothing Then first = latest
+                If latest IsNot Nothing AndAlso Not latest.Equals(first) Then Exit For
+                Threading.Thread.Sleep(500)
+            Next
+        Finally
+            EndClient(program)
+            RemoveRows(user)
+        End Try
+        Assert.NotNull(first)
+        Assert.NotEqual(first, latest)
     End Sub
 
 End Class
