@@ -19,7 +19,7 @@ passed=0; failed=0; status=0
 for proj in tests/*/*.vbproj; do
   name=$(basename "$proj" .vbproj)
   dll="$(dirname "$proj")/bin/Debug/net48/$name.dll"
-  export MONO_REGISTRY_PATH=$(mktemp -d)
+  export MONO_REGISTRY_PATH=$(mktemp -d) HOME=$(mktemp -d)
   out=$(cd "$(dirname "$dll")" && xvfb-run -a mono "$RUNNER" "$name.dll" 2>&1) || status=1
   echo "$out"
   line=$(echo "$out" | grep -E "^ +$name +Total:")
