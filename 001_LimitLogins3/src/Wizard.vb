@@ -30,7 +30,8 @@ Public Class Wizard
     ''' <summary>
     ''' Writes Ini\ServerShares\(domain).dmn: line 1 the share, line 2 "True" for a database, lines
     ''' 3 to 7 the database server, name, user, password and type, each with the key CheckIfDB
-    ''' reads it with. Ini\GlobalDB.ini, in the same layout, makes the database every domain's.
+    ''' reads it with. Ini\GlobalDB.ini, in the same layout, makes the database every domain's;
+    ''' Database.ini, in the same layout on the share, tells the clients to use the database.
     ''' </summary>
     Private Function SaveServerShare()
         Directory.CreateDirectory(My.Application.Info.DirectoryPath & "\Ini\ServerShares")
@@ -46,6 +47,12 @@ Public Class Wizard
             Lines.Add(Crypto.Encrypt(TypeOfDBCmbo.Text, "TYPE_KEY_PLACEHOLDER"))
         End If
         File.WriteAllLines(My.Application.Info.DirectoryPath & "\Ini\ServerShares\" & DomainData.Text & ".dmn", Lines.ToArray)
+        If DatabaseChk.Checked = True Then
+            Directory.CreateDirectory(ShareData.Text)
+            File.WriteAllLines(ShareData.Text & "\Database.ini", Lines.ToArray)
+        ElseIf File.Exists(ShareData.Text & "\Database.ini") Then
+            File.Delete(ShareData.Text & "\Database.ini")
+        End If
         If DatabaseChk.Checked = True And UseGlobalDbChk.Checked = True Then
             File.WriteAllLines(My.Application.Info.DirectoryPath & "\Ini\GlobalDB.ini", Lines.ToArray)
         ElseIf File.Exists(My.Application.Info.DirectoryPath & "\Ini\GlobalDB.ini") Then

@@ -13,7 +13,7 @@ Public Class WizardTests
             Directory.Exists(share & "/Data/Policy"), Crypto.Decrypt(ReadLine(share & "/dmn-setup.dmn", 1), "ENCRYPTION_KEY_PLACEHOLDER"), _
             Crypto.Decrypt(ReadLine(appDir & "Ini/Preferences.ini", 2), "ENCRYPTION_KEY_PLACEHOLDER")}
         UseDatabase(main)
-        Dim dbMode() As String = {CheckIfDB(), main.DatabaseInfoLbl.Text, MySQL.MySQLCountRowsInQuery("SHOW TABLES") > 0}
+        Dim dbMode() As String = {CheckIfDB(), main.DatabaseInfoLbl.Text, MySQL.MySQLCountRowsInQuery("SHOW TABLES") > 0, File.Exists(share & "/Database.ini")}
         Return shareMode.Concat(dbMode).ToArray
     End Function
 
@@ -24,6 +24,6 @@ Public Class WizardTests
         Dim share As String = Path.Combine(folder, "share")
         Dim seen() As String = inApp.SetUp(share, Environment.MachineName)
         Assert.Equal({Environment.MachineName, "True", Environment.MachineName, share, "False", "True", share, "secret", _
-                      "True", "limitlogins on localhost", "True"}, seen)
+                      "True", "limitlogins on localhost", "True", "True"}, seen)
     End Sub
 End Class
