@@ -210,6 +210,8 @@ Public Class RemoteAndLogsTests
         Environment.SetEnvironmentVariable("STUB_LOG", stubLog)
         main.RemoteConnectBtn.PerformClick()
         Wait(2000)
+        ' Mono keeps this per-user setting outside MONO_REGISTRY_PATH, shared by every run.
+        DeleteSetting("Settings", "Preferences", "RemoteConnection")
         Dim seen() As String = {logOff, File.Exists(rmt & ".one"), Crypto.Decrypt(File.ReadAllLines(share & "/Data/Remote/Message" & pcs(0) & ".rmt")(8), MsgKey)}
         Dim connected() As String = {File.ReadAllText(stubLog).Contains("mstsc.exe /v:" & pcs(0)) And File.ReadAllText(stubLog).Contains("mstsc.exe /v:" & pcs(1))}
         Return seen.Concat(execute).Concat(connected).ToArray
