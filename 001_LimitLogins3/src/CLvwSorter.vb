@@ -1,5 +1,3 @@
-Imports System.Collections
-
 ''' <summary>
 ''' Sorts a ListView's items by one column, read as text, date or number.
 ''' </summary>

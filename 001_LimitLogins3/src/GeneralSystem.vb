@@ -1,6 +1,3 @@
-Imports Microsoft.Win32
-Imports System.IO
-
 Module GeneralSystem
 
     Const LicenceKey As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\WindowsShared"

@@ -1,5 +1,3 @@
-Imports System.IO
-
 Public Class Wizard
 
     ''' <summary>

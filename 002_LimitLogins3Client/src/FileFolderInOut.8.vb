@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Security
-Imports MySql.Data.MySqlClient
-
 Partial Module FileFolderInOut
 
     ''' <summary>

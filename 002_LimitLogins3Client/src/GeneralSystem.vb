@@ -1,8 +1,3 @@
-Imports System.IO
-Imports System.Management
-Imports System.Security.Principal
-Imports System.Globalization
-
 Module GeneralSystem
 
     Public Function GenRandomNumber(ByVal intLow As Integer, ByVal intHigh As Integer) As Integer

@@ -1,6 +1,4 @@
 Option Explicit On
-Imports MySql.Data.MySqlClient
-Imports System.IO
 Module MySQL
 
     'The console copies its database choice to Database.ini beside Logins.exe on the share, in

@@ -1,6 +1,3 @@
-Imports System.DirectoryServices
-Imports System.Net
-
 Module modActiveDirectory
 
     ''' <summary>

@@ -1,5 +1,3 @@
-Imports System.IO
-
 Module FileFolderInOut
 
     ''' <summary>

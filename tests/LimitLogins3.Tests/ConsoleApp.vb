@@ -1,5 +1,3 @@
-Imports System.Windows.Forms
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ' The console keeps its settings beside its exe (My.Application.Info.DirectoryPath). A test runs

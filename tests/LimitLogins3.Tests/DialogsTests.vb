@@ -1,5 +1,3 @@
-Imports LimitLogins3
-
 ' A14-A18: the console's dialogs, opened from Form1's menu or button after the licence gate (trial)
 ' and the setup wizard, over the Languages and Help folders the build lays beside the console.
 Public Class DialogsTests

@@ -1,5 +1,3 @@
-Imports LimitLogins3
-
 ' A1: the licence gate, opened the way the program starts (StarterForm).
 Public Class LicenceTests
     Inherits MarshalByRefObject

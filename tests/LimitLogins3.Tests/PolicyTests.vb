@@ -1,6 +1,3 @@
-Imports System.Windows.Forms
-Imports LimitLogins3
-
 ' A4-A6: the directory's groups and a group's members are listed, and a policy saved for a user
 ' reads back into the editor, in share mode and then in database mode; defaults and copy/paste.
 Public Class PolicyTests

@@ -1,7 +1,3 @@
-Imports LimitLogins3
-Imports System.Windows.Forms
-Imports MySql.Data.MySqlClient
-
 ' A8-A13: sub-servers, logged-in computers, remote commands, computer info, logs and the client
 ' count, clicked in Form1 after the licence gate (trial) and the setup wizard, over a share holding
 ' what the client writes when bob logs on at two computers.

@@ -1,5 +1,3 @@
-Imports LimitLogins3
-
 ' A2/A3: a first run goes through the trial to the setup wizard, which saves the domain, share,
 ' client password and (opened again from Form1) the database, then Form1 works from them.
 Public Class WizardTests

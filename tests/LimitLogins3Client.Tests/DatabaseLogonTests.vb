@@ -1,5 +1,3 @@
-Imports MySql.Data.MySqlClient
-
 ' C1 in database mode: the console's database choice beside Logins.exe on the share (Database.ini,
 ' the layout of its .dmn files), the policy a clientsettings row, against the MariaDB the test
 ' scripts start (database limitlogins on 127.0.0.1).

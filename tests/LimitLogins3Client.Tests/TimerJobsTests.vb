@@ -1,5 +1,3 @@
-Imports System.Globalization
-
 ' C2-C5 and C8 in a client running from the share.
 Public Class TimerJobsTests
 
