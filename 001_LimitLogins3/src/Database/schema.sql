@@ -1,4 +1,4 @@
--- Limit Logins database (MariaDB/MySQL). Applied by scripts/mariadb.sh start.
+-- The console and client database (MariaDB/MySQL). Applied by scripts/mariadb.sh start.
 -- The programs insert positionally with null for the first column and read every
 -- other column by ordinal with GetString, so the column order below is the contract.
 -- Every value is text; check boxes are stored as 'True'/'False'.
