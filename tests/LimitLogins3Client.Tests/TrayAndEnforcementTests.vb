@@ -1,4 +1,4 @@
-' C6 and C7 through the client's own forms in this process (share-file mode).
+' C6, C7 and C8 through the client's own forms in this process (share-file mode).
 Public Class TrayAndEnforcementTests
 
     Private Shared ReadOnly Property MainFrm As MainFrm
@@ -50,6 +50,18 @@ Public Class TrayAndEnforcementTests
         Enforcement.CancelBtn.PerformClick()
         Assert.False(Enforcement.Visible)
         Assert.True(File.Exists(Path.Combine(share, "Data/Logins/alice/pc1.lgn")))
+    End Sub
+
+    <Fact>
+    Public Sub SuspendRemovesThisLoginAndMarksTheHibernation()
+        Dim share As String = LoggedInShare("pc1", "pc2")
+        MainFrm.str70SuspendRemoveConnection = True
+        MainFrm.HibernationStarted = False
+        GetType(MainFrm).GetMethod("PowerModeChanged", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(MainFrm, {Nothing, New Microsoft.Win32.PowerModeChangedEventArgs(Microsoft.Win32.PowerModes.Suspend)})
+        Assert.True(MainFrm.HibernationStarted)
+        Assert.False(File.Exists(Path.Combine(share, "Data/Logins/alice/pc1.lgn")))
+        Assert.True(File.Exists(Path.Combine(share, "Data/Logins/alice/pc2.lgn")))
     End Sub
 
 End Class
