@@ -26,11 +26,12 @@ Module modActiveDirectory
                 For intA = 0 To res.Properties("memberOf").Count - 1
                     strBack = res.Properties("memberOf")(intA)
 
-                    ' "CN=Admins,OU=Groups,DC=corp" gives "Admins".
+                    ' "CN=Admins,OU=Groups,DC=corp" gives "admins", lowercased as the console names
+                    ' the group's policy file.
                     intC = strBack.IndexOf("=", 1)
                     intB = strBack.IndexOf(",", 1)
                     If intC <> -1 And intB > intC Then
-                        MainFrm.GroupsBelongingToLst.Items.Add(strBack.Substring(intC + 1, intB - intC - 1))
+                        MainFrm.GroupsBelongingToLst.Items.Add(LCase(strBack.Substring(intC + 1, intB - intC - 1)))
                     End If
                 Next
             End If

@@ -39,6 +39,21 @@ Public Class LogonTests
         Assert.Contains(",LoginsExceeded,alice", File.ReadAllText(Path.Combine(share, "Data/Logins.log")))
     End Sub
 
+    ' The console names a group's policy file in lower case (Ini/Groups/sales.ini); the directory
+    ' says "Sales".
+    <Fact>
+    Public Sub GroupPolicySavedByTheConsoleAppliesToAMember()
+        Dim share As String = PrepareShare()
+        WritePolicy(share, "1")
+        File.Move(Path.Combine(share, "Ini/Users/alice.ini"), Path.Combine(share, "Ini/Groups/sales.ini"))
+        Dim program As Process = StartClient(share, "bob")
+        Try
+            Assert.Contains(",Login,sales", WaitFor(Path.Combine(share, "Data/Logins.log"), ",Login,sales", program))
+        Finally
+            EndClient(program)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub UserWithoutPolicyIsTurnedAway()
         Dim share As String = PrepareShare()
