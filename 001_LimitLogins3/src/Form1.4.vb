@@ -420,19 +420,15 @@ Partial Public Class Form1
             ' A row is matched on its eight shown columns (logfiles in list order); LIMIT 1 deletes
             ' one of identical rows per selected row.
             Dim LogColumns() As String = {"User", "Computer", "Domain", "Time", "Date", "LoginCode", "TypeOfLog", "PolicyApplied"}
-            For y = 0 To LogList.Items.Count - 1
-                If LogList.Items(y).Selected Then
-                    Using cn As New MySqlConnection(LoadDBSettings())
-                        Dim cmd As New MySqlCommand("DELETE FROM logfiles WHERE " & String.Join(" AND ", LogColumns.Select(Function(c) c & "=@" & c)) & " LIMIT 1", cn)
-                        For c As Integer = 0 To LogColumns.Length - 1
-                            cmd.Parameters.AddWithValue("@" & LogColumns(c), LogList.Items(y).SubItems(c).Text)
-                        Next
-                        cn.Open()
-                        cmd.ExecuteNonQuery()
-                    End Using
-                End If
-            Next
-            For Each LogItem As ListViewItem In LogList.Items.Cast(Of ListViewItem).Where(Function(i) i.Selected).ToList
+            For Each LogItem As ListViewItem In LogList.SelectedItems.Cast(Of ListViewItem).ToList
+                Using cn As New MySqlConnection(LoadDBSettings())
+                    Dim cmd As New MySqlCommand("DELETE FROM logfiles WHERE " & String.Join(" AND ", LogColumns.Select(Function(c) c & "=@" & c)) & " LIMIT 1", cn)
+                    For c As Integer = 0 To LogColumns.Length - 1
+                        cmd.Parameters.AddWithValue("@" & LogColumns(c), LogItem.SubItems(c).Text)
+                    Next
+                    cn.Open()
+                    cmd.ExecuteNonQuery()
+                End Using
                 LogItem.Remove()
             Next
         End If

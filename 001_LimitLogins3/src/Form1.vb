@@ -400,10 +400,7 @@ Partial Public Class Form1
         Dim Selected As ListView = GroupsLst
         If UserWillBeSaved.Checked = True Then Selected = UserNameLst
         Me.Cursor = Cursors.WaitCursor
-        For Each Item As ListViewItem In Selected.SelectedItems
-            FileFolderInOut.SaveSettings(Item.Text, UserWillBeSaved.Checked)
-            If Item.Text = "Everyone" Then Item.ImageIndex = 3 Else Item.ImageIndex = 0
-        Next
+        GeneralSystem.SaveSettingsForSelected(Selected)
         If Selected.SelectedItems.Count = 1 Then FileFolderInOut.ReadClientFile(Selected.SelectedItems(0).Text, UserWillBeSaved.Checked)
         Me.Cursor = Cursors.Default
     End Sub

@@ -137,6 +137,13 @@ Module GeneralSystem
     Public Function PasteSettings(ByVal lvwView As ListView)
         If CopiedName = "" Then Return Nothing
         ReadClientFile(CopiedName, CopiedIsUser)
+        Return SaveSettingsForSelected(lvwView)
+    End Function
+
+    ''' <summary>
+    ''' Saves the editor's policy for each selected user or group of the list and marks it as set.
+    ''' </summary>
+    Public Function SaveSettingsForSelected(ByVal lvwView As ListView)
         For Each Item As ListViewItem In lvwView.SelectedItems
             SaveSettings(Item.Text, lvwView Is Form1.UserNameLst)
             If Item.Text = "Everyone" Then Item.ImageIndex = 3 Else Item.ImageIndex = 0
