@@ -93,7 +93,6 @@ Partial Module FileFolderInOut
                             ' "Everyone" gets icon 2 rather than icon 1 after removal.
                             If strListView.SelectedItems.Item(i).Text = "Everyone" Then
                                 strListView.SelectedItems.Item(i).ImageIndex = 2
-                                i += 1
                             Else
                                 strListView.SelectedItems.Item(i).ImageIndex = 1
                             End If
@@ -129,7 +128,6 @@ Partial Module FileFolderInOut
                             ' 2.
                             If strListView.SelectedItems.Item(i).Text = "Everyone" Then
                                 strListView.SelectedItems.Item(i).ImageIndex = 2
-                                i += 1
                             Else
                                 strListView.SelectedItems.Item(i).ImageIndex = 1
                             End If

@@ -176,6 +176,7 @@ Partial Module FileFolderInOut
             Form1.ComputersLst.Refresh()
             Form1.ComputersLst.Sorting = SortOrder.None
         End If
+        Form1.TotalComputersData.Text = Form1.ComputersLst.Items.Count
         ' Always returns Nothing.
         Return (Nothing)
     End Function

@@ -272,6 +272,9 @@ Partial Module FileFolderInOut
                             If count = 14 Then
                                 chkstate = CBool(valueRead)
                             End If
+                            If count = 15 Then
+                                Form1.ComputerInfoLst.Items.Item(x).SubItems.Add(valueRead)
+                            End If
                             valueRead = reader.ReadLine
                         Loop
                         Form1.ComputerInfoLst.Items.Item(x).ImageIndex = (CheckForStaleConnection(Form1.ComputersLst.SelectedItems.Item(i).Text, chkontimestramp, chkstate, compdate))

@@ -230,7 +230,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ToolStripButton1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AlphabetizeUsersBtn.Click
-        UserNameLst.Sorting = SortOrder.Ascending
+        If AlphabetizeUsersBtn.Checked = True Then UserNameLst.Sorting = SortOrder.Ascending
     End Sub
 
     Private Sub AlphabetizeGroupsBtn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AlphabetizeGroupsBtn.CheckedChanged
@@ -243,7 +243,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ToolStripButton2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AlphabetizeGroupsBtn.Click
-        GroupsLst.Sorting = SortOrder.Ascending
+        If AlphabetizeGroupsBtn.Checked = True Then GroupsLst.Sorting = SortOrder.Ascending
     End Sub
 
     Private Sub SearchUsersBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SearchUsersBtn.Click

@@ -123,6 +123,9 @@ Partial Public Class Form1
         ' Assumes RefreshDomainList left at least one domain in the list. An empty list throws
         ' here.
         DomainsCombo.Text = DomainsCombo.Items(0)
+        If GetSetting("Settings", "OnExit", "Domain", "") <> "" Then
+            DomainsCombo.SelectedIndex = GetSetting("Settings", "OnExit", "Domain", "")
+        End If
 
         GroupsLst.View = View.Details
         UserNameLst.View = View.Details
@@ -204,6 +207,16 @@ Partial Public Class Form1
         End If
         GroupsFilterCmbo.Text = GroupsFilterCmbo.Items(0)
         UsersFilterCmbo.Text = UsersFilterCmbo.Items(0)
+        If GetSetting("Settings", "OnExit", "GroupsFilter", "") <> "" Then
+            GroupsFilterCmbo.SelectedIndex = GetSetting("Settings", "OnExit", "GroupsFilter", "")
+        End If
+        If GetSetting("Settings", "OnExit", "UsersFilter", "") <> "" Then
+            UsersFilterCmbo.SelectedIndex = GetSetting("Settings", "OnExit", "UsersFilter", "")
+        End If
+        ' The marker written by CacheGroups_Click starts the groups filter at its cached entry.
+        If System.IO.File.Exists(My.Application.Info.DirectoryPath & "\Cache\" & DomainsCombo.Text & "\GroupsDefault.ini") Then
+            GroupsFilterCmbo.SelectedIndex = 3
+        End If
 
         UserNameOptn.Text = GetUserName("", "")
         UserUsingSoftwareData.Text = GetUserName("", "")

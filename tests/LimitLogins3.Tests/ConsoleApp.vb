@@ -68,6 +68,23 @@ Public Module ConsoleApp
         Wait()
     End Sub
 
+    ' Answers the next message box the program shows with the button of this text.
+    Public Sub Answer(ByVal button As String)
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 For Each box As Form In Application.OpenForms.Cast(Of Form).ToList
+                                     For Each b As Button In box.Controls.OfType(Of Button)()
+                                         If b.Text.Replace("&", "") = button And Not TypeOf box Is LimitLogins3.Form1 Then
+                                             tmr.Stop()
+                                             b.PerformClick()
+                                             Exit Sub
+                                         End If
+                                     Next
+                                 Next
+                             End Sub
+        tmr.Start()
+    End Sub
+
     ' The program's default instance of a form that is open.
     Public Function OpenForm(Of F As Form)() As F
         Return Application.OpenForms.OfType(Of F)().FirstOrDefault()

@@ -72,8 +72,14 @@ Public Class DialogsTests
         frm.LanguageBox.SelectedItem = "Test"
         frm.ChangeBtn.PerformClick()
         Dim test() As String = {listed, main.GroupsGrp.Text, main.GroupsFilterCmbo.Items.Count, main.GroupsFilterCmbo.Text, ReadLine(AppDir & "Language.ini", 1)}
+        ' The view kept across the restart: the users filter, and the cached groups chosen as default.
+        main.UsersFilterCmbo.SelectedIndex = 2
+        Answer("Yes")
+        main.CacheGroups.PerformClick()
+        main.GroupsFilterCmbo.SelectedIndex = 0
         Restart()
-        Dim restarted As String = main.GroupsGrp.Text
+        Dim restarted As String = main.GroupsGrp.Text & " " & main.GroupsFilterCmbo.SelectedIndex & " " & main.UsersFilterCmbo.SelectedIndex
+        DeleteSetting("Settings", "OnExit")
         main.LanguageToolStripMenuItem.PerformClick()
         frm = OpenForm(Of ChangeLanguageFrm)()
         frm.LanguageBox.SelectedItem = "English"
@@ -84,7 +90,7 @@ Public Class DialogsTests
     <Fact>
     Public Sub LanguageChangeRelabelsTheConsoleAndStaysAfterARestart()
         Dim seen() As String = Start(Of DialogsTests)(Nothing).LanguageJob(AppDomain.CurrentDomain.BaseDirectory)
-        Assert.Equal({"English,Test", "Gruppen", "4", "Show Only Cached Groups", "Test", "Gruppen", "Groups", "4", "False"}, seen)
+        Assert.Equal({"English,Test", "Gruppen", "4", "Show Only Cached Groups", "Test", "Gruppen 3 2", "Groups", "4", "False"}, seen)
     End Sub
 
     Public Function HelpJob(ByVal bin As String) As String()

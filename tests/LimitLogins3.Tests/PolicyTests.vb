@@ -1,5 +1,6 @@
 ' A4-A6: the directory's groups and a group's members are listed, and a policy saved for a user
-' reads back into the editor, in share mode and then in database mode; defaults and copy/paste.
+' reads back into the editor, in share mode and then in database mode; defaults and copy/paste;
+' the group sort turned off; a policy removed.
 Public Class PolicyTests
     Inherits MarshalByRefObject
 
@@ -21,6 +22,9 @@ Public Class PolicyTests
         Dim main As Form1 = FirstRun(share, "localhost")
         main.ADAccessCmbo.SelectedItem = main.ADAccessCmbo.Items(1)
         Dim groups As String = String.Join(",", main.GroupsLst.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        ' Unchecking the sort button leaves the list unsorted.
+        main.AlphabetizeGroupsBtn.PerformClick()
+        groups &= " " & main.GroupsLst.Sorting.ToString
         main.GroupsLst.FindItemWithText("sales").Selected = True
         main.GroupWillBeSaved.Checked = True
         FileFolderInOut.ClickUserList(False)
@@ -42,6 +46,11 @@ Public Class PolicyTests
         seen.Add(defaulted & " " & main.LimitOfLoginsCmbo.Text & " " & File.Exists(share & "/Ini/Users/alice.ini"))
         UseDatabase(main)
         seen.Add(SaveAndReadBack(main, main.GroupsLst, "sales"))
+        ' Removing Everyone (no policy) with sales clears sales too.
+        main.GroupsLst.FindItemWithText("Everyone").Selected = True
+        Answer("Yes")
+        main.RemoveGroupSettingsBtn.PerformClick()
+        seen.Add(main.GroupsLst.FindItemWithText("sales").ImageIndex)
         Return seen.ToArray
     End Function
 
@@ -49,6 +58,6 @@ Public Class PolicyTests
     Public Sub PolicySavedForUserAndGroupReadsBack()
         Dim folder As String = Nothing
         Dim seen() As String = Start(Of PolicyTests)(folder).Run(Path.Combine(folder, "share"))
-        Assert.Equal({"accounting,domain admins,Everyone,helpdesk,sales", "alice,bob", "bob 3 True 0", "3 3 True", "sales 3 True 0"}, seen)
+        Assert.Equal({"accounting,domain admins,Everyone,helpdesk,sales None", "alice,bob", "bob 3 True 0", "3 3 True", "sales 3 True 0", "1"}, seen)
     End Sub
 End Class

@@ -98,23 +98,6 @@ Public Class RemoteAndLogsTests
         End Using
     End Sub
 
-    ' Answers the next message box the program shows with the button of this text.
-    Private Sub Answer(ByVal button As String)
-        Dim tmr As New Timer With {.Interval = 100}
-        AddHandler tmr.Tick, Sub()
-                                 For Each box As Form In Application.OpenForms.Cast(Of Form).ToList
-                                     For Each b As Button In box.Controls.OfType(Of Button)()
-                                         If b.Text.Replace("&", "") = button And box IsNot main Then
-                                             tmr.Stop()
-                                             b.PerformClick()
-                                             Exit Sub
-                                         End If
-                                     Next
-                                 Next
-                             End Sub
-        tmr.Start()
-    End Sub
-
     Private Function Names(ByVal lst As ListView) As String()
         Return lst.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray
     End Function
@@ -161,11 +144,17 @@ Public Class RemoteAndLogsTests
         Assert.Equal({"True", Path.Combine(folder, "sub"), "Directory", "False", "False", "Default", "Default", Path.Combine(folder, "share"), "True"}, seen)
     End Sub
 
-    ' A9 with share files: bob's two computers are listed; clearing one removes its records.
+    ' A9 with share files: bob's two computers are listed and counted, and the selected one's info
+    ' (A11) exported; clearing it removes its records.
     Public Function LoggedIn() As String()
         OpenConsole(False)
-        Dim listed As String = String.Join(",", Names(main.ComputersLst))
+        Dim listed As String = String.Join(",", Names(main.ComputersLst)) & " " & main.TotalComputersData.Text
         SelectComputers(pcs(0))
+        ShowTab(main.ComputerInfoLst)
+        main.SelectedComputersOptn.Checked = True
+        main.LoadComputerInfoBtn.PerformClick()
+        ExportListViewToCSV(AppDir & "selected.csv", main.ComputerInfoLst)
+        listed &= " " & File.ReadAllText(AppDir & "selected.csv").Contains("""" & pcs(0) & """,""bob"",""10.0.0.2""")
         Answer("Yes")
         main.RemoveComputerConnectionBtn.PerformClick()
         main.RefreshComputerList.PerformClick()
@@ -176,7 +165,7 @@ Public Class RemoteAndLogsTests
     Public Sub LoggedInComputersAreListedAndOneCleared()
         Dim inApp As RemoteAndLogsTests = Start(Of RemoteAndLogsTests)(Nothing)
         Dim seen() As String = inApp.LoggedIn()
-        Assert.Equal({String.Join(",", inApp.pcs), inApp.pcs(1), "False", "False"}, seen)
+        Assert.Equal({String.Join(",", inApp.pcs) & " 2 True", inApp.pcs(1), "False", "False"}, seen)
     End Sub
 
     ' A10 with share files: a log off, a message and a remote execute queued for both computers,
