@@ -8,4 +8,4 @@ if ! (exec 3<>/dev/tcp/127.0.0.1/25) 2>/dev/null; then
 fi
 cd "$FOLDER" && MONO_IOMAP=all xvfb-run -a mono SendEmail.exe
 cat SendEmail.log
-[ -n "$RECEIVER" ] && sleep 1 && kill "$RECEIVER"
+[ -z "$RECEIVER" ] || { sleep 1; kill "$RECEIVER"; }

@@ -28,12 +28,12 @@ Public Class Enforcement
             Else
                 RemoteLogoutBtn.Enabled = False
             End If
-            If MainFrm.str26SendShutdown = "True" Then
+            If MainFrm.str27SendRestart = "True" Then
                 RemoteRestartBtn.Enabled = True
             Else
                 RemoteRestartBtn.Enabled = False
             End If
-            If MainFrm.str27SendRestart = "True" Then
+            If MainFrm.str26SendShutdown = "True" Then
                 RemoteShutdownBtn.Enabled = True
             Else
                 RemoteShutdownBtn.Enabled = False

@@ -109,7 +109,7 @@ Partial Module FileFolderInOut
                             File.Delete(MainFrm.ServerShareData.Text & "\Data\Remote\Message" & MainFrm.ComputerNameData.Text & ".rmt")
                         End If
                     End If
-                Else
+                ElseIf SendNewMessageToUser IsNot Nothing Then
                     If MainFrm.str65MessageEnabled = True Then
                         If MainFrm.BalloonTipStop = False Then
                             MainFrm.SysTrayIcon.BalloonTipTitle = "New Message Received"

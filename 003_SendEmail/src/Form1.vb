@@ -180,9 +180,8 @@ Public Class Form1
 
         ' check if everything is ok before sending an email
         If Not ValidateInfo() Then
-            ' Failed validation leaves the form running; the End below runs only after a send
-            ' attempt, whether or not it succeeded.
-            Exit Sub
+            ' Failed validation ends the program as a send does; the reason is in the log.
+            End
         End If
 
         ' send the email

@@ -36,12 +36,18 @@ Public Class TrayAndEnforcementTests
         Assert.True(File.Exists(Path.Combine(share, "Data/Remote/pc2.one")))
     End Sub
 
+    ' alice's policy (Force Reboot, restart allowed, shut down not) read as at logon, then the
+    ' dialog, whose countdown is set long.
     <Fact>
     Public Sub CancelTakesOnlyTheClientPassword()
         Dim share As String = LoggedInShare("pc2")
+        WritePolicy(share, "1", 4, "Force Reboot", 26, "False", 27, "True")
+        MainFrm.FinalGroupLst.Items.Add("alice").SubItems.AddRange({"", "Users"})
+        FileFolderInOut.ReadClientFile("alice")
         MainFrm.str68Password = "secret"
         MainFrm.str3WarningTime = 60
         Enforcement.Show()
+        Assert.Equal({"Force Reboot", "True", "False"}, {MainFrm.EnforcementData.Text, Enforcement.RemoteRestartBtn.Enabled.ToString, Enforcement.RemoteShutdownBtn.Enabled.ToString})
         Enforcement.SpecialEnforcementLbl.Text = "Startup"
         Enforcement.PasswordData.Text = "wrong"
         Enforcement.CancelBtn.PerformClick()

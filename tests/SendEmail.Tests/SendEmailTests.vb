@@ -45,16 +45,7 @@ Public Class SendEmailTests
         Dim dir As String = PrepareFolder("")
         Dim logFile As String = Path.Combine(dir, "SendEmail.log")
         Dim program As Process = StartProgram(dir)
-        Try
-            Dim waited As Integer = 0
-            Do Until File.Exists(logFile) OrElse waited > 60000
-                Threading.Thread.Sleep(250)
-                waited += 250
-            Loop
-        Finally
-            ' A refused file leaves the invisible form running, as the program is written.
-            If Not program.HasExited Then program.Kill()
-        End Try
+        Assert.True(program.WaitForExit(60000), "SendEmail did not end after refusing")
         Dim log As String = File.ReadAllText(logFile)
         Assert.Contains("Invalid Host Name", log)
         Assert.DoesNotContain("sent successfully", log)
