@@ -112,12 +112,10 @@ Partial Module FileFolderInOut
                 mConnection.Open()
                 mRead = mComm.ExecuteReader
                 While (mRead.Read)
-                    ' Only this computer is listed on the lockout screen, and CurrentLoginsData is
-                    ' not updated in database mode.
-                    If LCase(mRead.GetString(1)) = LCase(Environment.MachineName) Then
-                        Enforcement.ComputersLst.Items.Add(mRead.GetString(1), 2)
-                    End If
+                    ' Every computer of the user is listed on the lockout screen, and counted.
+                    Enforcement.ComputersLst.Items.Add(mRead.GetString(1), 2)
                 End While
+                MainFrm.CurrentLoginsData.Text = Enforcement.ComputersLst.Items.Count
                 mRead.Close()
                 mConnection.Close()
             Catch ex As Exception

@@ -15,9 +15,10 @@ Partial Module FileFolderInOut
 #Region "Remote client"
     ''' <summary>
     ''' Reads one pending message for this computer, from the remote table when a database is
-    ''' configured or from the share's .rmt file otherwise. It returns no value.
+    ''' configured or from the share's .rmt file otherwise. It returns no value. BalloonClicked
+    ''' shows a database message that waits behind its balloon.
     ''' </summary>
-    Public Function RemoteMessage()
+    Public Function RemoteMessage(Optional ByVal BalloonClicked As Boolean = False)
         If MySQL.CheckIfDB = True Then
 
             Dim cnCompNames As MySqlConnection = New MySqlConnection(MySQL.LoadDBSettings())
@@ -62,11 +63,13 @@ Partial Module FileFolderInOut
                 drCompNames.Close()
                 cnCompNames.Close()
 
+                If BalloonClicked And SendNewMessageToUser IsNot Nothing Then SendNewMessageToUser = "True"
                 ' The rows are deleted before the message is shown, so each message is consumed
                 ' once even if showing it fails later. This removes every RemoteMessage row for
                 ' this computer and domain, including rows read before the last one. If() turns
-                ' Nothing into an empty string before escaping.
-                MySQL.MySQLupdateRecord("DELETE FROM remote WHERE ComputerName='" & MySqlHelper.EscapeString(If(MainFrm.ComputerNameData.Text, "")) & "' AND DomainName='" & MySqlHelper.EscapeString(If(MainFrm.str1DomainName, "")) & "' AND TypeOfRemote='RemoteMessage'")
+                ' Nothing into an empty string before escaping. As the share's .rmt, the rows
+                ' stay while their balloon waits to be clicked.
+                If SendNewMessageToUser = "True" Or MainFrm.str65MessageEnabled = False Then MySQL.MySQLupdateRecord("DELETE FROM remote WHERE ComputerName='" & MySqlHelper.EscapeString(If(MainFrm.ComputerNameData.Text, "")) & "' AND DomainName='" & MySqlHelper.EscapeString(If(MainFrm.str1DomainName, "")) & "' AND TypeOfRemote='RemoteMessage'")
                 If SendNewMessageToUser = "True" Then
                     If MainFrm.str65MessageEnabled = True Then
                         Message.Show()

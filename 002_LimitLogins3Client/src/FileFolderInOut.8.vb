@@ -70,8 +70,8 @@ Partial Module FileFolderInOut
                 If MainFrm.HibernationStarted = False Then
                     MainFrm.LoggingOut = True
                 End If
-                Enforcement.Show()
                 Enforcement.SpecialEnforcementLbl.Text = strOrder
+                Enforcement.Show()
             ElseIf strType = "RemoteExecute" Then
                 Dim psiFile As New ProcessStartInfo(strOrder)
                 If strRunAs = "True" Then

@@ -67,8 +67,8 @@ Partial Public Class MainFrm
             ' of 30 enforce after 30 minutes. The reset below repeats enforcement every further 30
             ' ticks.
             If TimeRestrictionCount >= strTimeRestrictionTime Then
-                Enforcement.Show()
                 Enforcement.SpecialEnforcementLbl.Text = str11TimeRestriction
+                Enforcement.Show()
                 Enforcement.EnforcementPicture.Image = My.Resources.Hour_Glass_Stop
 
                 FileFolderInOut.WriteLog("TimeRestriction")
@@ -117,7 +117,10 @@ Partial Public Class MainFrm
         Try
             ' The exact title text is compared, so only the new-message balloon opens a message.
             If SysTrayIcon.BalloonTipTitle = "New Message Received" Then
-                If FileFolderInOut.ReadLine(ServerShareData.Text & "\Data\Remote\Message" & ComputerNameData.Text & ".rmt", 1, "ENCRYPTION_KEY_PLACEHOLDER") = "M329J20218KWOIDJFEIWTL" Then
+                If MySQL.CheckIfDB = True Then
+                    FileFolderInOut.RemoteMessage(True)
+                    BalloonTipStop = False
+                ElseIf FileFolderInOut.ReadLine(ServerShareData.Text & "\Data\Remote\Message" & ComputerNameData.Text & ".rmt", 1, "ENCRYPTION_KEY_PLACEHOLDER") = "M329J20218KWOIDJFEIWTL" Then
 
                     Message.Show()
 
@@ -210,8 +213,8 @@ Partial Public Class MainFrm
                 ' str13SpecificTime must be in the same format TimeAmPm returns, or it never
                 ' matches.
                 If str13SpecificTime = GeneralSystem.TimeAmPm(Date.Now.Hour(), Date.Now.Minute()) Then
-                    Enforcement.Show()
                     Enforcement.SpecialEnforcementLbl.Text = str21SchEnfEnforcement
+                    Enforcement.Show()
                     Enforcement.EnforcementPicture.Image = My.Resources.Clock_Alarm_Stop
 
                     FileFolderInOut.WriteLog("ScheduledTime")

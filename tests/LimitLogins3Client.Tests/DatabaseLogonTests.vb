@@ -61,6 +61,44 @@ Public Class DatabaseLogonTests
         Assert.Equal(1L, Convert.ToInt64(counted))
     End Sub
 
+    ' C7 and C5 in this process in database mode (Database.ini where the client looks): the lockout
+    ' list holds each of the user's computers, and a balloon's message waits in the database until
+    ' the balloon is clicked.
+    <Fact>
+    Public Sub LockOutListAndBalloonMessageComeFromTheDatabase()
+        Dim share As String = Nothing
+        Dim user As String = PrepareDatabaseShare(share, False)
+        Dim ini As String = Path.Combine(Global.LimitLogins3Client.My.MyProject.Application.Info.DirectoryPath, "Database.ini")
+        Dim client = Global.LimitLogins3Client.My.MyProject.Forms
+        Execute("INSERT INTO computerinfo (ComputerName, UserName, DomainName, SessionID) VALUES (@p0, @p0, 'localhost', '1'), ('otherpc', @p0, 'localhost', '1')", user)
+        Execute("INSERT INTO remote (ComputerName, UserName, DomainName, TypeOfRemote, RemoteFile, AdminUser, AdminPass, AdminDomain) VALUES (@p0, 'admin', 'localhost', 'RemoteMessage', 'Hello', 'False', 'False', 'False')", user)
+        File.Copy(Path.Combine(share, "Database.ini"), ini)
+        Try
+            client.MainFrm.dbSettingsHaveBeenSet = False
+            client.MainFrm.UserNameData.Text = user
+            client.MainFrm.ComputerNameData.Text = user
+            client.MainFrm.str1DomainName = "localhost"
+            client.MainFrm.str65MessageEnabled = True
+            client.MainFrm.BalloonTipStop = False
+            client.Enforcement.Show()
+            Dim listed As String() = {client.Enforcement.ComputersLst.Items.Count.ToString, client.MainFrm.CurrentLoginsData.Text}
+            client.Enforcement.Close()
+            Assert.Equal({"2", "2"}, listed)
+            FileFolderInOut.RemoteMessage()
+            Assert.Equal(1L, Convert.ToInt64(Execute("SELECT COUNT(*) FROM remote WHERE ComputerName=@p0", user)))
+            Assert.True(client.MainFrm.BalloonTipStop)
+            GetType(MainFrm).GetMethod("SysTrayIcon_BalloonTipClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(client.MainFrm, {Nothing, EventArgs.Empty})
+            Assert.Equal("Hello", client.Message.MessageTxt.Text)
+            Assert.False(client.MainFrm.BalloonTipStop)
+            Assert.Equal(0L, Convert.ToInt64(Execute("SELECT COUNT(*) FROM remote WHERE ComputerName=@p0", user)))
+        Finally
+            File.Delete(ini)
+            client.MainFrm.dbSettingsHaveBeenSet = False
+            client.Message.Close()
+            RemoveRows(user)
+        End Try
+    End Sub
+
     ' C4 with the remote poll running: the login row keeps checking in.
     <Fact>
     Public Sub LoginKeepsCheckingIn()

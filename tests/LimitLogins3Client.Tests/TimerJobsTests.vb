@@ -6,7 +6,7 @@ Public Class TimerJobsTests
     <Fact>
     Public Sub TimeRestrictionIsEnforced()
         Dim share As String = PrepareShare()
-        WritePolicy(share, "1", 8, "True", 9, "2", 10, "Seconds", 11, "Force Suspend")
+        WritePolicy(share, "1", 8, "True", 9, "2", 10, "Seconds", 11, "Force Suspend", 70, "False")
         Dim program As Process = StartClient(share)
         Dim actions As String
         Try
@@ -16,6 +16,7 @@ Public Class TimerJobsTests
         End Try
         Assert.Contains("rundll32.exe powrprof.dll,SetSuspendState 0,1,0", actions)
         Assert.Contains(",TimeRestriction,alice", File.ReadAllText(Path.Combine(share, "Data/Logins.log")))
+        Assert.True(File.Exists(Path.Combine(share, "Data/Logins/alice/" & computer & ".lgn")), "a suspend that keeps the login removed it")
     End Sub
 
     <Fact>
@@ -24,7 +25,7 @@ Public Class TimerJobsTests
             Threading.Thread.Sleep(1000)
         Loop
         Dim share As String = PrepareShare()
-        WritePolicy(share, "1", 12, "True", 13, Date.Now.ToString("h:mm tt", CultureInfo.InvariantCulture), 14, "True", 15, "True", 16, "True", 17, "True", 18, "True", 19, "True", 20, "True", 21, "Force Hibernate")
+        WritePolicy(share, "1", 12, "True", 13, Date.Now.ToString("h:mm tt", CultureInfo.InvariantCulture), 14, "True", 15, "True", 16, "True", 17, "True", 18, "True", 19, "True", 20, "True", 21, "Force Hibernate", 70, "False")
         Dim program As Process = StartClient(share)
         Dim actions As String
         Try
@@ -34,6 +35,7 @@ Public Class TimerJobsTests
         End Try
         Assert.Contains("shutdown.exe /h", actions)
         Assert.Contains(",ScheduledTime,alice", File.ReadAllText(Path.Combine(share, "Data/Logins.log")))
+        Assert.True(File.Exists(Path.Combine(share, "Data/Logins/alice/" & computer & ".lgn")), "a hibernation that keeps the login removed it")
     End Sub
 
     <Fact>

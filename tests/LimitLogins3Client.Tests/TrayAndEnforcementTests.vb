@@ -58,6 +58,20 @@ Public Class TrayAndEnforcementTests
         Assert.True(File.Exists(Path.Combine(share, "Data/Logins/alice/pc1.lgn")))
     End Sub
 
+    ' C5: a remote order's dialog, with restarts allowed, is no startup: no remote button is left
+    ' to keep this login.
+    <Fact>
+    Public Sub RemoteOrderLeavesNoRemoteButtons()
+        Dim share As String = LoggedInShare("pc1", "pc2")
+        MainFrm.str43EnableRemoteCmds = True
+        MainFrm.str27SendRestart = "True"
+        QueueCommand(share, "pc1", "Reboot")
+        FileFolderInOut.RemoteExeFile()
+        Dim state As String() = {Enforcement.SpecialEnforcementLbl.Text, Enforcement.RemoteRestartBtn.Enabled.ToString}
+        Enforcement.Close()
+        Assert.Equal({"Force Reboot", "False"}, state)
+    End Sub
+
     <Fact>
     Public Sub SuspendRemovesThisLoginAndMarksTheHibernation()
         Dim share As String = LoggedInShare("pc1", "pc2")
