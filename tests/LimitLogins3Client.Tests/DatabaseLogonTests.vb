@@ -95,6 +95,7 @@ Public Class DatabaseLogonTests
             File.Delete(ini)
             client.MainFrm.dbSettingsHaveBeenSet = False
             client.Message.Close()
+            client.MainFrm.SysTrayIcon.Visible = False
             RemoveRows(user)
         End Try
     End Sub
