@@ -13,7 +13,7 @@ Public Class Crypto
     Public Shared Function Encrypt(ByVal stringToEncrypt As String, ByVal key As String) As String
         DES.Key = MD5Hash(key)
         DES.Mode = CipherMode.ECB
-        Dim buffer As Byte() = ASCIIEncoding.ASCII.GetBytes(stringToEncrypt)
+        Dim buffer As Byte() = Encoding.UTF8.GetBytes(stringToEncrypt)
         Return Convert.ToBase64String(DES.CreateEncryptor().TransformFinalBlock(buffer, 0, buffer.Length))
     End Function
 
@@ -22,7 +22,7 @@ Public Class Crypto
             DES.Key = MD5Hash(key)
             DES.Mode = CipherMode.ECB
             Dim buffer As Byte() = Convert.FromBase64String(encryptedString)
-            Return ASCIIEncoding.ASCII.GetString(DES.CreateDecryptor().TransformFinalBlock(buffer, 0, buffer.Length))
+            Return Encoding.UTF8.GetString(DES.CreateDecryptor().TransformFinalBlock(buffer, 0, buffer.Length))
         Catch
         End Try
     End Function

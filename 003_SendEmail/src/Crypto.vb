@@ -13,7 +13,7 @@ Public Class Crypto
     Public Shared Function Encrypt(ByVal stringToEncrypt As String, ByVal key As String) As String
         DES.Key = MD5Hash(key)
         DES.Mode = CipherMode.ECB
-        Dim Buffer As Byte() = ASCIIEncoding.ASCII.GetBytes(stringToEncrypt)
+        Dim Buffer As Byte() = Encoding.UTF8.GetBytes(stringToEncrypt)
         Return Convert.ToBase64String(DES.CreateEncryptor().TransformFinalBlock(Buffer, 0, Buffer.Length))
     End Function
 
@@ -24,7 +24,7 @@ Public Class Crypto
             DES.Key = MD5Hash(key)
             DES.Mode = CipherMode.ECB
             Dim Buffer As Byte() = Convert.FromBase64String(encryptedString)
-            result = ASCIIEncoding.ASCII.GetString(DES.CreateDecryptor().TransformFinalBlock(Buffer, 0, Buffer.Length))
+            result = Encoding.UTF8.GetString(DES.CreateDecryptor().TransformFinalBlock(Buffer, 0, Buffer.Length))
 
         Catch
         End Try

@@ -29,7 +29,13 @@ Public Class Form1
         body = GetText(txtBody)
 
         '' create mail message instance
-        email = New MailMessage(senderEmail, recipientEmail)
+        Try
+            email = New MailMessage(senderEmail, recipientEmail)
+        Catch ex As Exception
+            ' An address the mail classes refuse is logged as a failed send.
+            FileFolderInOut.WriteLog("Unable to send email. -" & ex.Message)
+            Return False
+        End Try
 
         ' set the subject and body text
         email.Subject = subject
@@ -56,7 +62,13 @@ Public Class Form1
         Integer.TryParse(txtPort.Text, portNum)
 
         If portNum <> 0 Then
-            SmtpMail.Port = portNum
+            Try
+                SmtpMail.Port = portNum
+            Catch ex As Exception
+                FileFolderInOut.WriteLog("Unable to send email. -" & ex.Message)
+                email.Dispose()
+                Return False
+            End Try
         End If
 
         ' if the smtp server need authentication

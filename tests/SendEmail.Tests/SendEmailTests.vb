@@ -1,13 +1,15 @@
 ' E1: SendEmail.exe started the way the client starts it, with Email.txt beside it.
 Public Class SendEmailTests
 
-    Private Shared Function PrepareFolder(ByVal host As String) As String
+    Private Shared ReadOnly Body As String = "Zo" & ChrW(235) & " is logged in 2 times"
+
+    Private Shared Function PrepareFolder(ByVal host As String, Optional ByVal sender As String = "client@example.com") As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), "sendemail-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
         Dim exe As String = GetType(Global.SendEmail.Crypto).Assembly.Location
         File.Copy(exe, Path.Combine(dir, "SendEmail.exe"))
         Dim key As String = "ENCRYPTION_KEY_PLACEHOLDER"
-        Dim values() As String = {"JWI39SJK2039", "False", host, "admin@example.com", "Logins exceeded", "client@example.com", "", "", "jdoe is logged in 2 times", "", "", "True"}
+        Dim values() As String = {"JWI39SJK2039", "False", host, "admin@example.com", "Logins exceeded", sender, "", "", Body, "", "", "True"}
         File.WriteAllLines(Path.Combine(dir, "Email.txt"), values.Select(Function(v) If(v = "", "", Global.SendEmail.Crypto.Encrypt(v, key))).ToArray())
         Return dir
     End Function
@@ -36,19 +38,22 @@ Public Class SendEmailTests
         End Try
         Dim received As String = receiver.StandardOutput.ReadToEnd()
         Assert.Contains("Subject: Logins exceeded", received)
-        Assert.Contains("jdoe is logged in 2 times", received)
+        ' The body comes through with its accented letter, base64 in UTF-8.
+        Assert.Contains(Convert.ToBase64String(Text.Encoding.UTF8.GetBytes(Body)), received)
         Assert.Contains("Email has been sent successfully!", File.ReadAllText(Path.Combine(dir, "SendEmail.log")))
     End Sub
 
     <Fact>
-    Public Sub RefusesAnEmptyHostAndSendsNothing()
-        Dim dir As String = PrepareFolder("")
-        Dim logFile As String = Path.Combine(dir, "SendEmail.log")
-        Dim program As Process = StartProgram(dir)
-        Assert.True(program.WaitForExit(60000), "SendEmail did not end after refusing")
-        Dim log As String = File.ReadAllText(logFile)
-        Assert.Contains("Invalid Host Name", log)
-        Assert.DoesNotContain("sent successfully", log)
+    Public Sub RefusesWhatItCannotSendAndEnds()
+        ' An empty host fails validation; an address the mail classes refuse fails the send.
+        For Each c As String() In {({"", "client@example.com", "Invalid Host Name"}), ({"127.0.0.1", "client@example.com@x", "Unable to send email"})}
+            Dim dir As String = PrepareFolder(c(0), c(1))
+            Dim program As Process = StartProgram(dir)
+            Assert.True(program.WaitForExit(60000), "SendEmail did not end after refusing")
+            Dim log As String = File.ReadAllText(Path.Combine(dir, "SendEmail.log"))
+            Assert.Contains(c(2), log)
+            Assert.DoesNotContain("sent successfully", log)
+        Next
     End Sub
 
 End Class
