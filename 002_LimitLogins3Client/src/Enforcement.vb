@@ -180,7 +180,7 @@ Public Class Enforcement
         PasswordData.Visible = True
         Me.AcceptButton = CancelBtn
         PasswordData.Focus()
-        If MainFrm.str68Password = "" Then MainFrm.str68Password = "DEFAULT_PASSWORD"
+        If MainFrm.str68Password = "" Then Exit Sub
         If PasswordData.Text = MainFrm.str68Password Then
             EnforcementTmr.Stop()
             CountDownSeconds = MainFrm.str3WarningTime
@@ -221,7 +221,7 @@ Public Class Enforcement
             LockOutScrn2.Close()
             intCount += 1
         Next
-        MsgBox("You are now permitted to use this computer.  The computer(s) you selected will be forced " & vbCrLf & "to remotely Logout.", MsgBoxStyle.Information, "You may remain logged in.")
+        If intCount > 0 Then MsgBox("You are now permitted to use this computer.  The computer(s) you selected will be forced " & vbCrLf & "to remotely Logout.", MsgBoxStyle.Information, "You may remain logged in.")
 
     End Sub
 
@@ -239,7 +239,7 @@ Public Class Enforcement
             LockOutScrn2.Close()
             intCount += 1
         Next
-        MsgBox("You are now permitted to use this computer.  The computer(s) you selected will be forced " & vbCrLf & "to remotely Restart.", MsgBoxStyle.Information, "You may remain logged in.")
+        If intCount > 0 Then MsgBox("You are now permitted to use this computer.  The computer(s) you selected will be forced " & vbCrLf & "to remotely Restart.", MsgBoxStyle.Information, "You may remain logged in.")
 
     End Sub
 
@@ -257,7 +257,7 @@ Public Class Enforcement
             LockOutScrn2.Close()
             intCount += 1
         Next
-        MsgBox("You are now permitted to use this computer.  The computer(s) you selected will be forced " & vbCrLf & "to remotely Shutdown.", MsgBoxStyle.Information, "You may remain logged in.")
+        If intCount > 0 Then MsgBox("You are now permitted to use this computer.  The computer(s) you selected will be forced " & vbCrLf & "to remotely Shutdown.", MsgBoxStyle.Information, "You may remain logged in.")
 
     End Sub
 

@@ -257,7 +257,8 @@ Partial Module FileFolderInOut
                 Catch ex As Exception
                     WriteErrorLog("Error - Line(" & Err.Erl & ") - Err#(" & Err().Number & ") - " & ex.StackTrace & " - (" & Err.Description & ")")
                 Finally
-
+                    ' Closes the local copy when a line throws, so the next copy can replace it.
+                    If ROobjfile IsNot Nothing Then ROobjfile.Close()
                 End Try
             End If
         End If

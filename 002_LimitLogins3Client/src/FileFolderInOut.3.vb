@@ -22,6 +22,8 @@ Partial Module FileFolderInOut
             Try
                 ' This is read once so that the same logon time goes into every statement below.
                 Dim f1DateLoggedIn As Date = MainFrm.FirstLoginTime
+                ' The applied group's name may hold a quote, so it goes in as a parameter.
+                Dim AppliedGroup As New MySqlParameter("@AppliedGroup", MainFrm.FinalGroupLst.Items(0).SubItems(1).Text.ToString)
                 ' A row is keyed by user, computer, domain and SessionID (MainFrm.RandomNumber). A
                 ' new session for the same user and computer therefore gets its own row instead of
                 ' taking over an older one.
@@ -48,11 +50,13 @@ Partial Module FileFolderInOut
                                             "'" & MainFrm.str66ReloadSettingsInterval & "'," & _
                                             "'" & MainFrm.str64ReloadClientSettings & "'," & _
                                             "'" & fvi.FileVersion & "'," & _
-                                            "'" & MainFrm.FinalGroupLst.Items(0).SubItems(1).Text.ToString & "')")
+                                            "@AppliedGroup)", AppliedGroup)
+                    ' This session's row is written: the branch below adds no second one.
+                    MainFrm.TermServRead = True
 
                 ElseIf MainFrm.str40DateOfExpire1 = "True" And MainFrm.TermServRead = False Then
-                    ' The matching row exists, but this branch still inserts a second row with the
-                    ' same key. It runs at most once, because TermServRead is then set to True.
+                    ' Reached only for a session row that this run has not inserted (both INSERTs
+                    ' set TermServRead), and at most once.
                     MySQL.MySQLupdateRecord("INSERT INTO computerinfo VALUES " & _
                                             "(null,'" & _
                                             SqlEscape(strComputer) & "'," & _
@@ -72,10 +76,9 @@ Partial Module FileFolderInOut
                                             "'" & MainFrm.str66ReloadSettingsInterval & "'," & _
                                             "'" & MainFrm.str64ReloadClientSettings & "'," & _
                                             "'" & fvi.FileVersion & "'," & _
-                                            "'" & MainFrm.FinalGroupLst.Items(0).SubItems(1).Text.ToString & "')")
+                                            "@AppliedGroup)", AppliedGroup)
 
-                    ' From now on, calls reach the UPDATE, which rewrites every row matching the
-                    ' key, including both inserted rows.
+                    ' From now on, calls reach the UPDATE, which rewrites the row matching the key.
                     MainFrm.TermServRead = True
 
                 Else
@@ -96,11 +99,11 @@ Partial Module FileFolderInOut
                                             "ConnectionIntervalSecs='" & MainFrm.str66ReloadSettingsInterval & "', " & _
                                             "ReloadClientSettings='" & MainFrm.str64ReloadClientSettings & "', " & _
                                             "ClientVersion='" & fvi.FileVersion & "', " & _
-                                            "AppliedGroup='" & MainFrm.FinalGroupLst.Items(0).SubItems(1).Text.ToString & "' " & _
+                                            "AppliedGroup=@AppliedGroup " & _
                                             "WHERE UserName = '" & SqlEscape(strUser) & _
                                             "' AND ComputerName = '" & SqlEscape(strComputer) & _
                                             "' AND DomainName = '" & SqlEscape(MainFrm.str1DomainName) & _
-                                            "' AND SessionID = '" & MainFrm.RandomNumber & "'")
+                                            "' AND SessionID = '" & MainFrm.RandomNumber & "'", AppliedGroup)
                 End If
             
             Catch ex As Exception

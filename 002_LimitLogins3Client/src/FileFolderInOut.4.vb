@@ -53,9 +53,10 @@ Partial Module FileFolderInOut
                 mRead.Close()
                 mConnection.Close()
                 ' CurrentLoginsData is only set after every row was read; if the query fails the
-                ' empty handler leaves it unchanged.
+                ' handler logs the error and leaves it unchanged.
                 MainFrm.CurrentLoginsData.Text = intCount
             Catch ex As Exception
+                WriteErrorLog("Error - Line(" & Err.Erl & ") - Err#(" & Err.Number & ") - " & ex.StackTrace & " - (" & Err.Description & ")")
             Finally
                 ' Closes the connection when an exception skipped the Close above.
                 If mConnection.State <> ConnectionState.Closed Then mConnection.Close()
@@ -169,19 +170,20 @@ Partial Module FileFolderInOut
             'Create List Of Enabled Groups for this User
             Try
                 'Create Query
-                strPriority += ("(dbUserGroup ='Everyone' AND db1DomainName=@DomainName) OR (")
+                strPriority += ("(dbUserGroup ='Everyone' AND db1DomainName=@DomainName) OR ((")
                 ' Item 0 of GroupsBelongingToLst is never included; groups start at index 1. With
-                ' groups at 1 and 2 this adds "dbUserGroup=@Group1 OR  dbUserGroup=@Group2 AND
-                ' db1DomainName=@DomainName)", closing the bracket opened above.
+                ' groups at 1 and 2 this adds "dbUserGroup=@Group1 OR  dbUserGroup=@Group2) AND
+                ' db1DomainName=@DomainName)", closing the brackets opened above, so the domain
+                ' applies to every group.
                 For intCount = 1 To MainFrm.GroupsBelongingToLst.Items.Count - 1
                     If intCount = MainFrm.GroupsBelongingToLst.Items.Count - 1 Then
-                        strPriority += " dbUserGroup=@Group" & intCount & " AND db1DomainName=@DomainName)"
+                        strPriority += " dbUserGroup=@Group" & intCount & ") AND db1DomainName=@DomainName)"
                     Else
                         strPriority += "dbUserGroup=@Group" & intCount & " OR "
                     End If
                 Next
-                ' A user in no group closes the bracket empty.
-                If MainFrm.GroupsBelongingToLst.Items.Count < 2 Then strPriority += "FALSE)"
+                ' A user in no group closes the brackets empty.
+                If MainFrm.GroupsBelongingToLst.Items.Count < 2 Then strPriority += "FALSE))"
 
                 strPriority += " OR (dbUserGroup =@UserName AND db1DomainName=@DomainName)"
                 strPriority = "Select dbUserGroup, dbTypeOfUserGroup, db1DomainName, db46Priority FROM clientsettings WHERE " & strPriority
@@ -230,6 +232,7 @@ Partial Module FileFolderInOut
                 lstItem.SubItems.Add(strType)
                 MainFrm.FinalGroupLst.Items.Add(lstItem)
             Catch ex As Exception
+                WriteErrorLog("Error - Line(" & Err.Erl & ") - Err#(" & Err.Number & ") - " & ex.StackTrace & " - (" & Err.Description & ")")
             Finally
                 If mConnection.State <> ConnectionState.Closed Then mConnection.Close()
 
@@ -282,6 +285,7 @@ Partial Module FileFolderInOut
             MainFrm.FinalGroupLst.Items.Add(lstItem)
 
         Catch ex As Exception
+            WriteErrorLog("Error - Line(" & Err.Erl & ") - Err#(" & Err.Number & ") - " & ex.StackTrace & " - (" & Err.Description & ")")
         Finally
 
         End Try

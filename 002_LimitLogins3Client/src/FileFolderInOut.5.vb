@@ -291,6 +291,7 @@ Partial Module FileFolderInOut
                     cnEmailSettings.Close()
                 End If
             Catch ex As Exception
+                WriteErrorLog("Error - Line(" & Err.Erl & ") - Err#(" & Err.Number & ") - " & ex.StackTrace & " - (" & Err.Description & ")")
                 If cnEmailSettings.State <> ConnectionState.Closed Then
                     cnEmailSettings.Close()
                 End If

@@ -138,6 +138,7 @@ Partial Module FileFolderInOut
                     objReader.Close()
                     mySqlConnect1.Close()
                 Catch ex As Exception
+                    WriteErrorLog("Error - Line(" & Err.Erl & ") - Err#(" & Err.Number & ") - " & ex.StackTrace & " - (" & Err.Description & ")")
                 Finally
                     If mySqlConnect1.State <> ConnectionState.Closed Then
                         mySqlConnect1.Close()
@@ -207,13 +208,13 @@ Partial Module FileFolderInOut
     ''' Logins.log, a per-user log only when Data\Logs exists, and the share-wide Data\Logins.log.
     ''' </summary>
     Function WriteLog(ByVal Message As String)
+        Dim ServerWrite As Object
         Try
             If MySQL.CheckIfDB = True Then
                 ' Needs at least one item in FinalGroupLst with a second column. Otherwise the
                 ' exception falls into the empty Catch and the entry is lost.
                 MySQL.MySQLupdateRecord("INSERT INTO logfiles VALUES (null,'" & MySqlHelper.EscapeString(MainFrm.UserNameData.Text) & "','" & MySqlHelper.EscapeString(MainFrm.ComputerNameData.Text) & "','" & MySqlHelper.EscapeString(MainFrm.str1DomainName) & "','" & DateTime.Now.ToString("t") & "','" & DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss") & "','" & MainFrm.RandomNumber & "','" & MySqlHelper.EscapeString(Message) & "','" & MySqlHelper.EscapeString(MainFrm.FinalGroupLst.Items(0).SubItems(1).Text.ToString) & "')")
             Else
-                Dim ServerWrite As Object
                 ' The local log is written first, so it still gets the entry when the share is
                 ' unreachable.
                 ServerWrite = New StreamWriter(My.Application.Info.DirectoryPath & "\Logins.log", True)
@@ -234,7 +235,8 @@ Partial Module FileFolderInOut
         Catch ex As Exception
 
         Finally
-
+            ' Closes a log left open when its line throws.
+            If ServerWrite IsNot Nothing Then ServerWrite.Close()
         End Try
         Return Nothing
 

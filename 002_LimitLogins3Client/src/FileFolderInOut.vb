@@ -36,7 +36,7 @@ Module FileFolderInOut
             CountFiles = intFileCount
 
         Catch ex As Exception
-
+            WriteErrorLog("Error - Line(" & Err().Erl & ") - Err#(" & Err().Number & ") - " & ex.StackTrace & " - (" & Err().Description & ")")
         End Try
 
     End Function

@@ -7,16 +7,15 @@ Partial Public Class MainFrm
     Private Sub MainFrm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         Try
-            WriteLog("Logout")
-
-            ' A user close only hides the window and cancels. The login record is removed only
-            ' when Windows or the application ends the form.
+            ' A user close only hides the window and cancels. The login record is removed, and the
+            ' logout logged, only when Windows or the application ends the form.
             If e.CloseReason = CloseReason.UserClosing Then
                 Me.WindowState = FormWindowState.Minimized
                 Me.ShowInTaskbar = False
                 e.Cancel = True
                 Exit Sub
             Else
+                WriteLog("Logout")
 
                 If str34SEmailLogOut = True Then
 

@@ -284,9 +284,9 @@ Partial Public Class MainFrm
                 AdvancedBtn.ImageIndex = 0
                 Me.BackgroundImage = My.Resources.ClientBackground_Collapsed
             End If
-            ' An empty configured password falls back to a built-in default.
+            ' Without a configured password nothing unlocks the admin view.
             If str68Password = "" Then
-                str68Password = "limit4you"
+                Exit Sub
             End If
             If PasswordBoxData.Text = str68Password Then
                 AdminViewGrp.Visible = True

@@ -25,12 +25,14 @@ Module MySQL
 
     End Function
 
-    ' Performs an INSERT, UPDATE or DELETE and returns the number of rows affected (0 on error).
-    Public Function MySQLupdateRecord(ByVal query As String) As Integer
+    ' Performs an INSERT, UPDATE or DELETE, with the values of its @-named parameters, and returns
+    ' the number of rows affected (0 on error).
+    Public Function MySQLupdateRecord(ByVal query As String, ByVal ParamArray parameters() As MySqlParameter) As Integer
 
         Dim cn As New MySqlConnection(LoadDBSettings())
         Try
             Dim cmd As New MySqlCommand(query, cn)
+            cmd.Parameters.AddRange(parameters)
             cn.Open()
             Return cmd.ExecuteNonQuery()
         Catch exc As Exception

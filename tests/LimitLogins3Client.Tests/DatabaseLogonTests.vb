@@ -100,6 +100,42 @@ Public Class DatabaseLogonTests
         End Try
     End Sub
 
+    ' C1's lookups in this process: a group's policy applies in its own domain only, and a
+    ' terminal-server session's login row is written once, with its group, whose name holds a quote.
+    <Fact>
+    Public Sub PolicyLookupAndLoginRowKeepToDomainAndSession()
+        Dim share As String = Nothing
+        Dim user As String = PrepareDatabaseShare(share, False)
+        Dim ini As String = Path.Combine(Global.LimitLogins3Client.My.MyProject.Application.Info.DirectoryPath, "Database.ini")
+        Dim client = Global.LimitLogins3Client.My.MyProject.Forms
+        Dim elsewhere As String = user & " accounting"
+        Dim office As String = user & " director's office"
+        Execute("INSERT INTO clientsettings (dbUserGroup, dbTypeOfUserGroup, db1DomainName, db46Priority) VALUES (@p0, 'Group', 'otherdomain', '7'), (@p1, 'Group', 'localhost', '9')", elsewhere, office)
+        File.Copy(Path.Combine(share, "Database.ini"), ini)
+        Try
+            client.MainFrm.dbSettingsHaveBeenSet = False
+            client.MainFrm.UserNameData.Text = user
+            client.MainFrm.str1DomainName = "localhost"
+            client.MainFrm.GroupsBelongingToLst.Items.AddRange({"", elsewhere, office})
+            FileFolderInOut.FindAllEnabledGroups()
+            Dim applied As String() = client.MainFrm.FinalGroupLst.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray()
+            Assert.Equal({office, user}, applied)
+            client.MainFrm.str40DateOfExpire1 = "True"
+            FileFolderInOut.AddLoginToServer(user, "pc1")
+            FileFolderInOut.AddLoginToServer(user, "pc1")
+            Assert.Equal(1L, Convert.ToInt64(Execute("SELECT COUNT(*) FROM computerinfo WHERE UserName=@p0 AND AppliedGroup=@p1", user, office)))
+            Assert.Equal(1L, Convert.ToInt64(Execute("SELECT COUNT(*) FROM computerinfo WHERE UserName=@p0", user)))
+        Finally
+            File.Delete(ini)
+            client.MainFrm.dbSettingsHaveBeenSet = False
+            client.MainFrm.str40DateOfExpire1 = Nothing
+            client.MainFrm.GroupsBelongingToLst.Items.Clear()
+            client.MainFrm.FinalGroupLst.Items.Clear()
+            Execute("DELETE FROM clientsettings WHERE dbUserGroup IN (@p0, @p1)", elsewhere, office)
+            RemoveRows(user)
+        End Try
+    End Sub
+
     ' C4 with the remote poll running: the login row keeps checking in.
     <Fact>
     Public Sub LoginKeepsCheckingIn()

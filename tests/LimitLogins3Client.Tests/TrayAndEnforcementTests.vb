@@ -49,6 +49,20 @@ Public Class TrayAndEnforcementTests
         Enforcement.Show()
         Assert.Equal({"Force Reboot", "True", "False"}, {MainFrm.EnforcementData.Text, Enforcement.RemoteRestartBtn.Enabled.ToString, Enforcement.RemoteShutdownBtn.Enabled.ToString})
         Enforcement.SpecialEnforcementLbl.Text = "Startup"
+        ' Remote log off with no computer chosen sends nothing, so it gives no leave to stay.
+        Dim shown As String = ""
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Text = "You may remain logged in.").ToList
+                                     shown = box.Text
+                                     box.Close()
+                                 Next
+                             End Sub
+        tmr.Start()
+        Enforcement.RemoteLogoutBtn.PerformClick()
+        tmr.Stop()
+        Assert.Equal("", shown)
+        Assert.True(Enforcement.Visible)
         Enforcement.PasswordData.Text = "wrong"
         Enforcement.CancelBtn.PerformClick()
         Assert.True(Enforcement.Visible)
