@@ -9,9 +9,8 @@ Public Class AddRemoteConnection
     End Sub
 
     Private Sub BrowseBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BrowseBtn.Click
-        LoadRemoteConnection.ShowDialog()
-        ' The dialog result is not checked, so cancelling copies whatever FileName already holds.
-        RemoteConnectLocationData.Text = LoadRemoteConnection.FileName
+        ' A cancelled dialog keeps the typed path.
+        If LoadRemoteConnection.ShowDialog() = DialogResult.OK Then RemoteConnectLocationData.Text = LoadRemoteConnection.FileName
     End Sub
 
     Private Sub RemoteConnectLocationData_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoteConnectLocationData.TextChanged

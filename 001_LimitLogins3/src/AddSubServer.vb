@@ -79,8 +79,8 @@ Public Class AddSubServer
         If System.IO.Directory.Exists(ServerShareData.Text) Then
             '********************* Check to see if the user has rights to the server share *****************
             If System.IO.Directory.Exists(ServerShareData.Text) Then
-                ' This stays in effect for the rest of the procedure, so later errors, including
-                ' the settings file write, are skipped silently.
+                ' This covers the write probe below; from the settings file write on, an error is
+                ' reported (SaveFailed).
                 On Error Resume Next
                 Dim FFR As Object = New System.IO.StreamWriter(ServerShareData.Text & "\DeleteMe.txt", True)
                 FFR.WriteLine("Delete this file. It is not important.")
@@ -102,6 +102,7 @@ Public Class AddSubServer
         End If
 
         Dim FFO As Object
+        On Error GoTo SaveFailed
 
         If Not System.IO.Directory.Exists(My.Application.Info.DirectoryPath & "\Ini\SubServers\" & DomainNameData.Text) Then
             System.IO.Directory.CreateDirectory(My.Application.Info.DirectoryPath & "\Ini\SubServers\" & DomainNameData.Text)
@@ -114,9 +115,13 @@ Public Class AddSubServer
         FFO.Close()
         CreateClientServerShare(ServerShareData.Text, DomainNameData.Text)
 
-        ' There is no duplicate check, so re-adding a name lists it twice.
-        Form1.SubServerCmbo.Items.Add(NameOfSubData.Text)
+        ' Re-adding a name rewrites its file and keeps its one entry in the list.
+        If Not Form1.SubServerCmbo.Items.Contains(NameOfSubData.Text) Then Form1.SubServerCmbo.Items.Add(NameOfSubData.Text)
         Cursor = Cursors.Default
         StatusLbl.Text = "Completed"
+        Exit Sub
+SaveFailed:
+        MsgBox("The Sub-Server could not be saved (" & Err.Description & ").", MsgBoxStyle.Exclamation, "Sub-Server Not Saved")
+        Cursor = Cursors.Default
     End Sub
 End Class

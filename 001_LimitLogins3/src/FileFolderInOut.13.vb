@@ -209,9 +209,10 @@ Partial Module FileFolderInOut
     ''' Returns False on any exception, including a failure to open the file.
     ''' </summary>
     Public Function ExportListViewToCSV(ByVal filename As String, ByVal lv As ListView) As Boolean
+        Dim file As System.IO.StreamWriter
         Try
             'open file
-            Dim file As New System.IO.StreamWriter(filename)
+            file = New System.IO.StreamWriter(filename)
             'loop columns
             For c As Integer = 0 To lv.Columns.Count - 1
                 'write comma with text
@@ -234,6 +235,9 @@ Partial Module FileFolderInOut
             file.Close()
         Catch ex As Exception
             Return False
+        Finally
+            ' A failed export closes its file too.
+            If file IsNot Nothing Then file.Close()
         End Try
         Return True
     End Function

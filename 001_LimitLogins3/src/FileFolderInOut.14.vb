@@ -110,7 +110,7 @@ Partial Module FileFolderInOut
                 If MsgBox("Are you sure you want to remove the computer connection of the computer(s) selected?", vbYesNo, "Are you sure?") = vbYes Then
                     For lngY = 0 To Form1.ComputersLst.SelectedItems.Count - 1
                         ' The item's Tag holds the full path of its login file. Any error in
-                        ' this branch is swallowed by the empty handler.
+                        ' this branch ends it and is logged.
                         If System.IO.File.Exists(Form1.ComputersLst.SelectedItems(lngY).Tag) Then
                             System.IO.File.Delete(Form1.ComputersLst.SelectedItems(lngY).Tag)
                         End If
@@ -121,7 +121,7 @@ Partial Module FileFolderInOut
                     Next lngY
                 End If
             Catch ex As Exception
-
+                WriteErrorLog("Error - Line(" & Err.Erl & ") - Err#(" & Err.Number & ") - " & ex.StackTrace & " - (" & Err.Description & ")")
             End Try
         End If
 
@@ -154,7 +154,7 @@ Partial Module FileFolderInOut
                     Next lngY
                 End If
             Catch ex As Exception
-
+                WriteErrorLog("Error - Line(" & Err.Erl & ") - Err#(" & Err.Number & ") - " & ex.StackTrace & " - (" & Err.Description & ")")
             End Try
         End If
         Return Nothing

@@ -78,7 +78,8 @@ Partial Module FileFolderInOut
 
                     'AllowedRestrictions[] needs to have the name we are checking in [1]   ( AllowedRestrictions(0))
                     'See if windows login name is a member of name provided, 
-                    If IsMember(AllowedRestrictions(1).Trim) Then
+                    ' A blank or short line names no group and is passed over.
+                    If UBound(AllowedRestrictions) >= 2 AndAlso IsMember(AllowedRestrictions(1).Trim) Then
                         CurrentSecurityLevel = AllowedRestrictions(2).Trim
                         ' try to shortcircuit this every time consuming loop
                         '  Pick the highest level of rights, incase user appears twice; server level takes highest overall level

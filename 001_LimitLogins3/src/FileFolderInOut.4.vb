@@ -13,8 +13,8 @@ Partial Module FileFolderInOut
             ' Both stay Nothing if no option in their group is checked. VB's & then turns Nothing
             ' into an empty string, so the column receives ''.
             Dim strLimitType, strTime As String
-            ' Any exception from here through the insert or update ends the save with nothing
-            ' logged. The return value is the same as on success.
+            ' Any exception from here through the insert or update ends the save and is logged.
+            ' The return value is the same as on success.
             Try
                 ' When more than one option is checked, the last matching line wins.
                 If Form1.LogOffOptn.Checked = True Then strLimitType = "LogOff"
@@ -196,6 +196,7 @@ Partial Module FileFolderInOut
 
                 End If
             Catch ex As Exception
+                WriteErrorLog("Error - Line(" & Err.Erl & ") - Err#(" & Err.Number & ") - " & ex.StackTrace & " - (" & Err.Description & ")")
             End Try
         Else
             ' File storage, used when no database is configured. Errors in this branch are written

@@ -93,7 +93,8 @@ Partial Module FileFolderInOut
                         Dim reader As MySqlDataReader
                         reader = command.ExecuteReader
 
-                        While reader.Read()
+                        ' A failed open leaves reader unset; Resume Next would otherwise loop here.
+                        While reader IsNot Nothing AndAlso reader.Read()
                             ' SELECT * means column 1 depends on the computerinfo column order.
                             ' Image 1 marks database rows and image 0 marks file rows.
                             Form1.ComputersLst.Items.Add(reader.GetString(1), 1)
@@ -132,7 +133,7 @@ Partial Module FileFolderInOut
                             Dim reader As MySqlDataReader
                             reader = command.ExecuteReader
 
-                            While reader.Read()
+                            While reader IsNot Nothing AndAlso reader.Read()
                                 Form1.ComputersLst.Items.Add(reader.GetString(1), 1)
                             End While
                             reader.Close()

@@ -202,8 +202,9 @@ Partial Module FileFolderInOut
                                     Loop
                                     Form1.ComputerInfoLst.Items.Item(x).ImageIndex = (CheckForStaleConnection(compname, chkontimestramp, chkstate, compdate))
                                     x = x + 1
-                                    reader.Close()
                                 End If
+                                ' Closed as well when the file is empty or its first line blank.
+                                reader.Close()
                             End If
                             i = i + 1
                         End If

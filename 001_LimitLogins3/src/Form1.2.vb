@@ -390,7 +390,7 @@ Partial Public Class Form1
         Try
             Dim sfdExporter As SaveFileDialog
             sfdExporter = New SaveFileDialog
-            sfdExporter.Filter = "CSV files|(*.CSV)*.csv"
+            sfdExporter.Filter = "CSV files (*.csv)|*.csv"
             sfdExporter.FilterIndex = 1
             sfdExporter.RestoreDirectory = True
             If sfdExporter.ShowDialog = DialogResult.OK Then
@@ -414,7 +414,7 @@ Partial Public Class Form1
         Try
             Dim sfdExporter As SaveFileDialog
             sfdExporter = New SaveFileDialog
-            sfdExporter.Filter = "CSV files|(*.CSV)*.csv"
+            sfdExporter.Filter = "CSV files (*.csv)|*.csv"
             sfdExporter.FilterIndex = 1
             sfdExporter.RestoreDirectory = True
             If sfdExporter.ShowDialog = DialogResult.OK Then

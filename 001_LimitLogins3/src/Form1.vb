@@ -123,7 +123,7 @@ Partial Public Class Form1
         ' Assumes RefreshDomainList left at least one domain in the list. An empty list throws
         ' here.
         DomainsCombo.Text = DomainsCombo.Items(0)
-        If GetSetting("Settings", "OnExit", "Domain", "") <> "" Then
+        If GetSetting("Settings", "OnExit", "Domain", "") <> "" AndAlso GetSetting("Settings", "OnExit", "Domain", "") < DomainsCombo.Items.Count Then
             DomainsCombo.SelectedIndex = GetSetting("Settings", "OnExit", "Domain", "")
         End If
 
@@ -227,9 +227,9 @@ Partial Public Class Form1
         AddListOfSubServers()
 
         ScheduledLogOffData.Text = langDisabled
-        If GetSetting("Settings", "OnExit", "SubServer", "") <> "" Then
-            ' The saved index refers to the sub-server list as it was at exit. It must still be in
-            ' range for the list just loaded, or the assignment throws.
+        If GetSetting("Settings", "OnExit", "SubServer", "") <> "" AndAlso GetSetting("Settings", "OnExit", "SubServer", "") < SubServerCmbo.Items.Count Then
+            ' The saved index refers to the sub-server list as it was at exit. One past the list
+            ' just loaded (a sub-server gone since) leaves Default chosen.
             SubServerCmbo.SelectedIndex = GetSetting("Settings", "OnExit", "SubServer", "")
         End If
 

@@ -34,8 +34,7 @@ Module MySQL
     Public Function MySQLupdateRecord(ByVal query As String) As Integer
 
         Dim cn As New MySqlConnection(LoadDBSettings())
-        ' Any exception is caught silently, so a failed open or statement returns 0, the same as a
-        ' statement that changed no rows.
+        ' Any exception is logged and gives 0, the same as a statement that changed no rows.
         Try
             Dim cmd As MySqlCommand
             Dim rowsReturned As Integer = 0
@@ -47,7 +46,7 @@ Module MySQL
             Return rowsReturned
 
         Catch exc As Exception
-
+            WriteErrorLog("Error - Line(" & Err.Erl & ") - Err#(" & Err.Number & ") - " & exc.StackTrace & " - (" & Err.Description & ")")
         Finally
 
             'before you exit the function, check to make sure the connection is closed
@@ -62,7 +61,7 @@ Module MySQL
         Dim cn As New MySqlConnection(LoadDBSettings())
         Dim ct As Integer
 
-        ' On any exception the function returns 0, not the partial count.
+        ' On any exception, which is logged, the function returns 0, not the partial count.
         Try
             Dim query As String = query2
             Dim cmd As New MySqlCommand(query, cn)
@@ -75,7 +74,7 @@ Module MySQL
             dr.Close()
             Return ct
         Catch ex As Exception
-
+            WriteErrorLog("Error - Line(" & Err.Erl & ") - Err#(" & Err.Number & ") - " & ex.StackTrace & " - (" & Err.Description & ")")
         Finally
             If cn.State <> ConnectionState.Closed Then
                 cn.Close()

@@ -28,10 +28,8 @@ Public Class RestrictUsers
             ' Item 0 is "Read Only", so the least permission is the default.
             RightsCmbo.Text = RightsCmbo.Items(0)
             AddGroupsToRestrictedUsers(DomainData.Text)
-            ' This needs AddGroupsToRestrictedUsers to have added at least one group. If the list
-            ' is empty, Items(0) throws and the catch skips the rest of Load, including the
-            ' translated captions.
-            GroupCmbo.Text = GroupCmbo.Items(0)
+            ' With no group found (the domain not reached), the saved restrictions still load.
+            If GroupCmbo.Items.Count > 0 Then GroupCmbo.Text = GroupCmbo.Items(0)
 
             FileFolderInOut.LoadGroupRestrictionsIntoList()
 

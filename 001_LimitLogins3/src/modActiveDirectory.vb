@@ -113,6 +113,8 @@ Module modActiveDirectory
 
         Try
 
+            ' An empty password binds unauthenticated, which proves nothing, so it gives False.
+            If strPassword = "" Then Return False
             ' The credentials are checked only when FindOne forces the bind. Any exception, from a
             ' bad password or an unreachable domain, gives False.
             Dim objEntry As System.DirectoryServices.DirectoryEntry = New System.DirectoryServices.DirectoryEntry("LDAP://" & strDomain, strLoginName, strPassword)
@@ -277,6 +279,14 @@ Module modActiveDirectory
     End Function
 
     ''' <summary>
+    ''' Escapes a value for an LDAP search filter (RFC 4515), so that \, *, ( and ) in a search text
+    ''' or group name are matched as written.
+    ''' </summary>
+    Private Function EscapeLdap(ByVal value As String) As String
+        Return value.Replace("\", "\5c").Replace("*", "\2a").Replace("(", "\28").Replace(")", "\29")
+    End Function
+
+    ''' <summary>
     ''' Appends to Form1.UserNameLst and always returns Nothing; the list is not cleared here, so
     ''' the caller must clear it. ADAccessCmbo item 0 selects WinNT and item 1 selects LDAP.
     ''' UsersFilterCmbo 0 shows all, 1 only configured and 2 only unconfigured users. Image 0 marks
@@ -351,7 +361,7 @@ Module modActiveDirectory
                     If Form1.SearchUsersBtn.Checked = True Then
                         ' Here the search text goes into the LDAP filter with a wildcard on each
                         ' side, rather than being matched afterwards as in the WinNT branch.
-                        dirSearcher.Filter = "(&(objectCategory=person)(objectClass=user)(sAMAccountName=*" & Form1.UserSearchTxt.Text & "*))"
+                        dirSearcher.Filter = "(&(objectCategory=person)(objectClass=user)(sAMAccountName=*" & EscapeLdap(Form1.UserSearchTxt.Text) & "*))"
                     Else
                         dirSearcher.Filter = "(&(objectCategory=person)(objectClass=user))"
                     End If
@@ -394,7 +404,7 @@ Module modActiveDirectory
                         .SearchRoot = GroupEntry
                         ' The group is located by CN within the whole domain, so the name must be
                         ' the group's CN, not its account name.
-                        .Filter = "(&(ObjectClass=Group)(CN=" & strGroupName & "))"
+                        .Filter = "(&(ObjectClass=Group)(CN=" & EscapeLdap(strGroupName) & "))"
                     End With
                     Dim GroupNames As Object = GroupSearch.FindOne.GetDirectoryEntry.Properties("member")
                     For Each UserEntry As Object In DirectCast(GroupNames, IEnumerable)
@@ -503,7 +513,7 @@ Module modActiveDirectory
                     dirSearcher.PageSize = 1000
 
                     If Form1.SearchUsersBtn.Checked = True Then
-                        dirSearcher.Filter = "(&(objectCategory=person)(objectClass=user)(sAMAccountName=*" & Form1.UserSearchTxt.Text & "*))"
+                        dirSearcher.Filter = "(&(objectCategory=person)(objectClass=user)(sAMAccountName=*" & EscapeLdap(Form1.UserSearchTxt.Text) & "*))"
                     Else
                         dirSearcher.Filter = "(&(objectCategory=person)(objectClass=user))"
                     End If
@@ -544,7 +554,7 @@ Module modActiveDirectory
                     Dim GroupEntry As New DirectoryEntry("LDAP://" & strDomain)
                     With GroupSearch
                         .SearchRoot = GroupEntry
-                        .Filter = "(&(ObjectClass=Group)(CN=" & strGroupName & "))"
+                        .Filter = "(&(ObjectClass=Group)(CN=" & EscapeLdap(strGroupName) & "))"
                     End With
                     Dim GroupNames As Object = GroupSearch.FindOne.GetDirectoryEntry.Properties("member")
                     For Each UserEntry As Object In DirectCast(GroupNames, IEnumerable)

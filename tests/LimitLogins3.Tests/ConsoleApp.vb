@@ -6,6 +6,7 @@
 Public Module ConsoleApp
 
     Public Const LicenceKey As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\WindowsShared"
+    Public ReadOnly ClientPassword As String = "s" & ChrW(233) & "cret"
 
     ' Creates the copy and returns an instance of T made inside its domain.
     Public Function Start(Of T)(ByRef folder As String) As T
@@ -30,8 +31,8 @@ Public Module ConsoleApp
         Loop
     End Sub
 
-    ' A first run the way its user does it: the licence gate, Trial, and the wizard with a share.
-    ' Returns Form1. The files the build lays beside the console for the share get stand-ins.
+    ' A first run the way its user does it: the licence gate, Trial, and the wizard with a share
+    ' and a client password with an accented letter. Returns Form1. The files the build lays beside the console for the share get stand-ins.
     Public Function FirstRun(ByVal share As String, ByVal domainName As String) As LimitLogins3.Form1
         Dim appDir As String = AppDomain.CurrentDomain.BaseDirectory
         Directory.CreateDirectory(appDir & "ClientInstallFiles")
@@ -47,19 +48,20 @@ Public Module ConsoleApp
         Dim wiz As LimitLogins3.Wizard = OpenForm(Of LimitLogins3.Wizard)()
         wiz.DomainData.Text = domainName
         wiz.ShareData.Text = share
-        wiz.WizardPasswordData.Text = "secret"
+        wiz.WizardPasswordData.Text = ClientPassword
         wiz.FinishBtn.PerformClick()
         Wait(2000)
         Return OpenForm(Of LimitLogins3.Form1)()
     End Function
 
-    ' Opens the wizard from Form1's Edit menu and saves the test database (scripts/mariadb.sh).
-    Public Sub UseDatabase(ByVal main As LimitLogins3.Form1)
+    ' Opens the wizard from Form1's Edit menu and saves the test database (scripts/mariadb.sh) on
+    ' this server.
+    Public Sub UseDatabase(ByVal main As LimitLogins3.Form1, Optional ByVal server As String = "localhost")
         main.SetupWizardToolStripMenuItem.PerformClick()
         Wait()
         Dim wiz As LimitLogins3.Wizard = OpenForm(Of LimitLogins3.Wizard)()
         wiz.DatabaseChk.Checked = True
-        wiz.DBServerIP.Text = "localhost"
+        wiz.DBServerIP.Text = server
         wiz.DBName.Text = "limitlogins"
         wiz.DBUser.Text = "limitlogins"
         wiz.DBPass.Text = "limitlogins"
@@ -68,13 +70,14 @@ Public Module ConsoleApp
         Wait()
     End Sub
 
-    ' Answers the next message box the program shows with the button of this text.
-    Public Sub Answer(ByVal button As String)
+    ' Answers the next message box the program shows (of this title, when one is given) with the
+    ' button of this text.
+    Public Sub Answer(ByVal button As String, Optional ByVal title As String = Nothing)
         Dim tmr As New Timer With {.Interval = 100}
         AddHandler tmr.Tick, Sub()
                                  For Each box As Form In Application.OpenForms.Cast(Of Form).ToList
                                      For Each b As Button In box.Controls.OfType(Of Button)()
-                                         If b.Text.Replace("&", "") = button And Not TypeOf box Is LimitLogins3.Form1 Then
+                                         If b.Text.Replace("&", "") = button And Not TypeOf box Is LimitLogins3.Form1 And (title Is Nothing OrElse box.Text = title) Then
                                              tmr.Stop()
                                              b.PerformClick()
                                              Exit Sub

@@ -131,14 +131,26 @@ Public Class DialogsTests
         dlg.RightsCmbo.SelectedItem = "Save Settings Only"
         dlg.AddBtn.PerformClick()
         dlg.SaveBtn.PerformClick()
+        ' Opened again on a domain out of reach (nothing listens on 127.0.0.2), it still shows the
+        ' saved row.
+        main.DomainsCombo.Items.Add("127.0.0.2")
+        main.DomainsCombo.SelectedItem = "127.0.0.2"
+        Answer("OK", "Domain not found")
+        main.GroupRestrictionsToolStripMenuItem.PerformClick()
+        dlg = OpenForm(Of RestrictUsers)()
+        Dim listed As Integer = dlg.AssignedRightsLst.Items.Count
+        dlg.CancelBtn.PerformClick()
+        main.DomainsCombo.SelectedIndex = 0
+        ' A blank line ahead of the row, as an edit by hand may leave, keeps the restriction.
+        File.WriteAllText(AppDir & "Ini/Restrictions.ini", vbCrLf & File.ReadAllText(AppDir & "Ini/Restrictions.ini"))
         Restart()
-        Return {File.ReadAllText(AppDir & "Ini/Restrictions.ini").Trim, main.GroupControlLevelLbl.Text, main.SaveBtn.Enabled, main.RemoteLogoutBtn.Enabled, _
+        Return {listed, File.ReadAllText(AppDir & "Ini/Restrictions.ini").Trim, main.GroupControlLevelLbl.Text, main.SaveBtn.Enabled, main.RemoteLogoutBtn.Enabled, _
                 main.RemoveComputerConnectionBtn.Enabled, main.GroupRestrictionsToolStripMenuItem.Enabled}
     End Function
 
     <Fact>
     Public Sub GroupRestrictionLeavesOnlyItsFeatures()
         Dim seen() As String = Start(Of DialogsTests)(Nothing).RestrictionsJob(AppDomain.CurrentDomain.BaseDirectory)
-        Assert.Equal({"localhost,domain admins,Save Settings Only", "Save Settings Only", "True", "False", "False", "False"}, seen)
+        Assert.Equal({"1", "localhost,domain admins,Save Settings Only", "Save Settings Only", "True", "False", "False", "False"}, seen)
     End Sub
 End Class

@@ -54,6 +54,24 @@ Public Class PolicyTests
         Return seen.ToArray
     End Function
 
+    ' With the database server out of reach (nothing listens on 127.0.0.2), a save is logged as
+    ' failed, and a user's computers are listed as none instead of the console hanging.
+    Public Function Unreachable(ByVal share As String) As String()
+        Dim main As Form1 = FirstRun(share, "localhost")
+        UseDatabase(main, "127.0.0.2")
+        main.UserNameLst.Items.Add("bob").Selected = True
+        main.UserWillBeSaved.Checked = True
+        main.SaveBtn.PerformClick()
+        FileFolderInOut.ClickUserList(True)
+        Return {File.ReadAllText(AppDomain.CurrentDomain.BaseDirectory & "AdminError.log").Contains("MySQLupdateRecord"), main.ComputersLst.Items.Count}
+    End Function
+
+    <Fact>
+    Public Sub UnreachableDatabaseIsLoggedAndListsNothing()
+        Dim folder As String = Nothing
+        Assert.Equal({"True", "0"}, Start(Of PolicyTests)(folder).Unreachable(Path.Combine(folder, "share")))
+    End Sub
+
     <Fact>
     Public Sub PolicySavedForUserAndGroupReadsBack()
         Dim folder As String = Nothing

@@ -117,19 +117,34 @@ Public Class RemoteAndLogsTests
         Next
     End Sub
 
-    ' A8 in the domain's database mode: the sub-server added in AddSubServer is listed, switching
-    ' to it works from its own share (a file share), and removing it goes back to Default.
-    Public Function SubServer() As String()
-        OpenConsole(True)
-        Directory.CreateDirectory(AppDir & "sub")
+    Private Sub AddSub(ByVal name As String)
         main.AddSubServerBtn.PerformClick()
         Dim add As AddSubServer = OpenForm(Of AddSubServer)()
-        add.NameOfSubData.Text = "Lab2"
+        add.NameOfSubData.Text = name
         add.ServerShareData.Text = AppDir & "sub"
         add.AddServerBtn.PerformClick()
         add.Close()
+    End Sub
+
+    ' A8 in the domain's database mode: the sub-server added in AddSubServer is listed (one whose
+    ' settings file cannot be written is refused), switching to it works from its own share (a
+    ' file share), a start after its file is gone opens on Default, and removing it goes back to
+    ' Default.
+    Public Function SubServer() As String()
+        OpenConsole(True)
+        Directory.CreateDirectory(AppDir & "sub")
+        Answer("OK", "Sub-Server Not Saved")
+        AddSub("Lab 2/East")
+        AddSub("Lab2")
         main.SubServerCmbo.SelectedItem = "Lab2"
-        Dim switched() As String = {Directory.Exists(AppDir & "sub/Data/Policy"), main.DirectoryData.Text, main.DirectoryLbl.Text, CheckIfDB() = True}
+        Dim switched() As String = {String.Join(",", main.SubServerCmbo.Items.Cast(Of String)), Directory.Exists(AppDir & "sub/Data/Policy"), main.DirectoryData.Text, main.DirectoryLbl.Text, CheckIfDB() = True}
+        main.Close()
+        File.Delete(AppDir & "Ini/SubServers/" & Environment.MachineName & "/Lab2.sub")
+        StartConsole()
+        main = Shown(Of Form1)()
+        switched = switched.Concat({main.SubServerCmbo.Text}).ToArray
+        AddSub("Lab2")
+        main.SubServerCmbo.SelectedItem = "Lab2"
         Answer("Yes")
         main.RemoveSubServerBtn.PerformClick()
         Forget()
@@ -141,7 +156,7 @@ Public Class RemoteAndLogsTests
     Public Sub SubServerIsAddedSwitchedToAndRemoved()
         Dim folder As String = Nothing
         Dim seen() As String = Start(Of RemoteAndLogsTests)(folder).SubServer()
-        Assert.Equal({"True", Path.Combine(folder, "sub"), "Directory", "False", "False", "Default", "Default", Path.Combine(folder, "share"), "True"}, seen)
+        Assert.Equal({"Default,Lab2", "True", Path.Combine(folder, "sub"), "Directory", "False", "Default", "False", "Default", "Default", Path.Combine(folder, "share"), "True"}, seen)
     End Sub
 
     ' A9 with share files: bob's two computers are listed and counted, and the selected one's info

@@ -21,7 +21,7 @@ Public Class WizardTests
         Dim inApp As WizardTests = Start(Of WizardTests)(folder)
         Dim share As String = Path.Combine(folder, "share")
         Dim seen() As String = inApp.SetUp(share, Environment.MachineName)
-        Assert.Equal({Environment.MachineName, "True", Environment.MachineName, share, "False", "True", share, "secret", _
+        Assert.Equal({Environment.MachineName, "True", Environment.MachineName, share, "False", "True", share, ClientPassword, _
                       "True", "limitlogins on localhost", "True", "True"}, seen)
     End Sub
 End Class

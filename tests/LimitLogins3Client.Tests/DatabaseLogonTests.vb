@@ -116,6 +116,7 @@ Public Class DatabaseLogonTests
             client.MainFrm.dbSettingsHaveBeenSet = False
             client.MainFrm.UserNameData.Text = user
             client.MainFrm.str1DomainName = "localhost"
+            client.MainFrm.FinalGroupLst.Items.Clear()
             client.MainFrm.GroupsBelongingToLst.Items.AddRange({"", elsewhere, office})
             FileFolderInOut.FindAllEnabledGroups()
             Dim applied As String() = client.MainFrm.FinalGroupLst.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray()
