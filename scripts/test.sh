@@ -20,7 +20,13 @@ for proj in tests/*/*.vbproj; do
   name=$(basename "$proj" .vbproj)
   dll="$(dirname "$proj")/bin/Debug/net48/$name.dll"
   export MONO_REGISTRY_PATH=$(mktemp -d) HOME=$(mktemp -d)
-  out=$(cd "$(dirname "$dll")" && xvfb-run -a mono "$RUNNER" "$name.dll" 2>&1) || status=1
+  # A suite whose X server could not be reached (seen now and then at a suite's first test) runs
+  # once more; any other failure stands.
+  for try in 1 2; do
+    st=0; out=$(cd "$(dirname "$dll")" && xvfb-run -a mono "$RUNNER" "$name.dll" 2>&1) || st=1
+    echo "$out" | grep -q "Could not open display" || break
+  done
+  [ $st -eq 0 ] || status=1
   echo "$out"
   line=$(echo "$out" | grep -E "^ +$name +Total:")
   total=$(echo "$line" | sed -E 's/.*Total: ([0-9]+).*/\1/'); bad=$(echo "$line" | sed -E 's/.*Failed: ([0-9]+).*/\1/')
