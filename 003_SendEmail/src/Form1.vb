@@ -133,7 +133,7 @@ Public Class Form1
             validationPassed = False
             ' Every check runs and appends a tab-indented line, so the log lists all failures, not
             ' just the first.
-            tempSB.Append("" & vbTab & "Invalid Host Name" & vbNewLine)
+            tempSB.Append(vbTab & "Invalid Host Name" & vbNewLine)
         End If
 
         ' validate username and password
@@ -142,13 +142,13 @@ Public Class Form1
             If txtUserName.Text.Trim() = "" _
             OrElse txtUserName.Text.Trim() = txtUserName.DefaultText Then
                 validationPassed = False
-                tempSB.Append("" & vbTab & "Invalid User Name" & vbNewLine)
+                tempSB.Append(vbTab & "Invalid User Name" & vbNewLine)
             End If
 
             If txtPassword.Text.Trim() = "" _
             OrElse txtPassword.Text.Trim() = txtPassword.DefaultText Then
                 validationPassed = False
-                tempSB.Append("" & vbTab & "Invalid Password" & vbNewLine)
+                tempSB.Append(vbTab & "Invalid Password" & vbNewLine)
             End If
         End If
 
@@ -156,14 +156,14 @@ Public Class Form1
         If Not Regex.IsMatch(txtSenderEmail.Text.Trim(), validEmail) _
            OrElse txtSenderEmail.Text.Trim() = txtSenderEmail.DefaultText Then
             validationPassed = False
-            tempSB.Append("" & vbTab & "Invalid Sender Email Address" & vbNewLine)
+            tempSB.Append(vbTab & "Invalid Sender Email Address" & vbNewLine)
         End If
 
         ' validate reciepient's email address
         If Not Regex.IsMatch(txtRecipientEmail.Text.Trim(), validEmail) _
        OrElse txtRecipientEmail.Text.Trim() = txtRecipientEmail.DefaultText Then
             validationPassed = False
-            tempSB.Append("" & vbTab & "Invalid Recipient Email Address" & vbNewLine)
+            tempSB.Append(vbTab & "Invalid Recipient Email Address" & vbNewLine)
         End If
 
         ' check for the attachment
@@ -172,7 +172,7 @@ Public Class Form1
             ' before sending.
             If Not My.Computer.FileSystem.FileExists(txtAttachment.Text.Trim()) Then
                 validationPassed = False
-                tempSB.Append("" & vbTab & "Invalid Attachment file path" & vbNewLine)
+                tempSB.Append(vbTab & "Invalid Attachment file path" & vbNewLine)
             End If
         End If
 
