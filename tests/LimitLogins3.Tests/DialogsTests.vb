@@ -4,7 +4,7 @@ Public Class DialogsTests
     Inherits MarshalByRefObject
 
     Private Shared ReadOnly AppDir As String = AppDomain.CurrentDomain.BaseDirectory
-    ' The client's key for the e-mail settings (002 FileFolderInOut.5).
+    ' The client's key for the e-mail settings (002 FileFolderInOut.MessagesAndEmail).
     Private Const ClientEmailKey As String = "CHANGE_ME_CRYPTO_PASSPHRASE"
     Private main As Form1
 
