@@ -77,12 +77,12 @@ Partial Public Class MainFrm
 
                 If str36SEmailTimeRestriction = True Then
 
-                    Dim body As String
-                    body = "The user " & UserNameData.Text & " has logged out (Time Restriction)."
                     Dim subject As String
-                    subject = "The user " & UserNameData.Text & " has logged out of " & ComputerNameData.Text & " due to a Time Restriction. (" & Now & ")"
+                    subject = "The user " & UserNameData.Text & " has logged out (Time Restriction)."
+                    Dim body As String
+                    body = "The user " & UserNameData.Text & " has logged out of " & ComputerNameData.Text & " due to a Time Restriction. (" & Now & ")"
 
-                    FileFolderInOut.SendEmail(body, subject)
+                    FileFolderInOut.SendEmail(subject, body)
                     ' Only the first enforcement sends email. This code never sets the flag back
                     ' to True.
                     str36SEmailTimeRestriction = False
@@ -225,12 +225,12 @@ Partial Public Class MainFrm
 
                     If str37SEmailSpecificTime = True Then
 
-                        Dim body As String
-                        body = "The user " & UserNameData.Text & " has logged out (Specific Time)."
                         Dim subject As String
-                        subject = "The user " & UserNameData.Text & " has logged out of " & ComputerNameData.Text & " due to a Specific Time Restriction. (" & Now & ")"
+                        subject = "The user " & UserNameData.Text & " has logged out (Specific Time)."
+                        Dim body As String
+                        body = "The user " & UserNameData.Text & " has logged out of " & ComputerNameData.Text & " due to a Specific Time Restriction. (" & Now & ")"
 
-                        FileFolderInOut.SendEmail(body, subject)
+                        FileFolderInOut.SendEmail(subject, body)
                         str37SEmailSpecificTime = False
                     End If
 
