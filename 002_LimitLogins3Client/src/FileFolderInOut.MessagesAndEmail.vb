@@ -37,7 +37,7 @@ Partial Module FileFolderInOut
 
                 Dim SendNewMessageToUser As String
                 Dim UserWhoSentIt As String
-                Dim DisableReply As String
+                Dim AllowReply As String
                 Dim ComputerWhoSentIt As String
                 Dim EnableSound As String
                 Dim LoopSound As String
@@ -51,7 +51,7 @@ Partial Module FileFolderInOut
                 While drCompNames.Read
                     SendNewMessageToUser = drCompNames.GetString(7)
                     UserWhoSentIt = drCompNames.GetString(2)
-                    DisableReply = drCompNames.GetString(6)
+                    AllowReply = drCompNames.GetString(6)
                     ComputerWhoSentIt = drCompNames.GetString(2)
                     EnableSound = drCompNames.GetString(8)
                     LoopSound = drCompNames.GetString(9)
@@ -83,7 +83,7 @@ Partial Module FileFolderInOut
                         MainFrm.str62MessageEnableSoundCmbo = MsgSound
                         Message.MessageTxt.Text = MessageMsg
 
-                        If DisableReply = "True" Then
+                        If AllowReply = "True" Then
                             Message.ReplyBtn.Enabled = True
                         End If
 
@@ -148,7 +148,7 @@ Partial Module FileFolderInOut
                     strLine = objReader.ReadLine()
                     Dim SendNewMessageToUser As String
                     Dim UserWhoSentIt As String
-                    Dim DisableReply As String
+                    Dim AllowReply As String
                     Dim ComputerWhoSentIt As String
                     Dim EnableSound As String
                     Dim LoopSound As String
@@ -168,7 +168,7 @@ Partial Module FileFolderInOut
                             ComputerWhoSentIt = Crypto.Decrypt(strLine, "ENCRYPTION_KEY_PLACEHOLDER")
                         End If
                         If intLineCount = 4 Then
-                            DisableReply = Crypto.Decrypt(strLine, "ENCRYPTION_KEY_PLACEHOLDER")
+                            AllowReply = Crypto.Decrypt(strLine, "ENCRYPTION_KEY_PLACEHOLDER")
                         End If
                         If intLineCount = 5 Then
                             DateString = Crypto.Decrypt(strLine, "ENCRYPTION_KEY_PLACEHOLDER")
@@ -203,7 +203,7 @@ Partial Module FileFolderInOut
                                 MainFrm.str62MessageEnableSoundCmbo = MsgSound
                                 Message.MessageTxt.Text = MessageMsg
 
-                                If DisableReply = "True" Then
+                                If AllowReply = "True" Then
                                     Message.ReplyBtn.Enabled = True
                                 End If
 
