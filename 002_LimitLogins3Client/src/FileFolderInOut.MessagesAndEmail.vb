@@ -21,19 +21,19 @@ Partial Module FileFolderInOut
     Public Function RemoteMessage(Optional ByVal BalloonClicked As Boolean = False)
         If MySQL.CheckIfDB = True Then
 
-            Dim cnCompNames As MySqlConnection = New MySqlConnection(MySQL.LoadDBSettings())
-            Dim cmdCompNames As MySqlCommand
-            Dim sSQLCompNames As String
-            Dim drCompNames As MySqlDataReader
+            Dim cnMessages As MySqlConnection = New MySqlConnection(MySQL.LoadDBSettings())
+            Dim cmdMessages As MySqlCommand
+            Dim sSQLMessages As String
+            Dim drMessages As MySqlDataReader
 
             Try
-                sSQLCompNames = "SELECT * FROM remote WHERE ComputerName=@ComputerName AND DomainName=@DomainName AND TypeOfRemote='RemoteMessage'"
-                cmdCompNames = New MySqlCommand(sSQLCompNames, cnCompNames)
-                cmdCompNames.Parameters.AddWithValue("@ComputerName", MainFrm.ComputerNameData.Text)
-                cmdCompNames.Parameters.AddWithValue("@DomainName", MainFrm.str1DomainName)
+                sSQLMessages = "SELECT * FROM remote WHERE ComputerName=@ComputerName AND DomainName=@DomainName AND TypeOfRemote='RemoteMessage'"
+                cmdMessages = New MySqlCommand(sSQLMessages, cnMessages)
+                cmdMessages.Parameters.AddWithValue("@ComputerName", MainFrm.ComputerNameData.Text)
+                cmdMessages.Parameters.AddWithValue("@DomainName", MainFrm.str1DomainName)
 
-                cnCompNames.Open()
-                drCompNames = cmdCompNames.ExecuteReader
+                cnMessages.Open()
+                drMessages = cmdMessages.ExecuteReader
 
                 Dim SendNewMessageToUser As String
                 Dim UserWhoSentIt As String
@@ -48,20 +48,20 @@ Partial Module FileFolderInOut
                 ' Each row overwrites the previous values, so only the last matching row is kept.
                 ' GetString throws on a NULL column, which jumps to the Catch before the DELETE,
                 ' so the row stays for the next call.
-                While drCompNames.Read
-                    SendNewMessageToUser = drCompNames.GetString(7)
-                    UserWhoSentIt = drCompNames.GetString(2)
-                    AllowReply = drCompNames.GetString(6)
-                    ComputerWhoSentIt = drCompNames.GetString(2)
-                    EnableSound = drCompNames.GetString(8)
-                    LoopSound = drCompNames.GetString(9)
-                    MsgSound = drCompNames.GetString(11)
-                    MessageMsg = drCompNames.GetString(5)
-                    DateString = drCompNames.GetString(10)
+                While drMessages.Read
+                    SendNewMessageToUser = drMessages.GetString(7)
+                    UserWhoSentIt = drMessages.GetString(2)
+                    AllowReply = drMessages.GetString(6)
+                    ComputerWhoSentIt = drMessages.GetString(2)
+                    EnableSound = drMessages.GetString(8)
+                    LoopSound = drMessages.GetString(9)
+                    MsgSound = drMessages.GetString(11)
+                    MessageMsg = drMessages.GetString(5)
+                    DateString = drMessages.GetString(10)
                 End While
 
-                drCompNames.Close()
-                cnCompNames.Close()
+                drMessages.Close()
+                cnMessages.Close()
 
                 If BalloonClicked And SendNewMessageToUser IsNot Nothing Then SendNewMessageToUser = "True"
                 ' The rows are deleted before the message is shown, so each message is consumed
@@ -129,8 +129,8 @@ Partial Module FileFolderInOut
                 WriteErrorLog("Error - Line(" & Err.Erl & ") - Err#(" & Err.Number & ") - " & ex.StackTrace & " - (" & Err.Description & ")")
             Finally
                 ' This closes the connection when the reader path threw before its own Close.
-                If cnCompNames.State <> ConnectionState.Closed Then
-                    cnCompNames.Close()
+                If cnMessages.State <> ConnectionState.Closed Then
+                    cnMessages.Close()
                 End If
             End Try
         Else
