@@ -162,7 +162,7 @@ Partial Module FileFolderInOut
     Public Function FindAllEnabledGroups()
         Dim strDisplayName As String
         Dim lstItem As ListViewItem
-        Dim strGroupNames As String
+        Dim strGroupPriority2 As String
         Dim strPriority As String = ""
         Dim intCount As Integer
         If MySQL.CheckIfDB = True Then
@@ -206,8 +206,6 @@ Partial Module FileFolderInOut
                 mConnection.Open()
                 mRead = mComm.ExecuteReader
                 While (mRead.Read)
-                    Dim test As String = mRead.GetString(0)
-
                     ' Column 3 is db46Priority, padded so it sorts as text in the first column.
                     strPriority = (AddZeros(mRead.GetString(3)))
                     strDisplayName = mRead.GetString(0)
@@ -221,14 +219,14 @@ Partial Module FileFolderInOut
                 RemoveDuplicatesFromListBox(MainFrm.FinalGroupLst)
                 ' After de-duplication the first row is taken; its Text is the padded priority and
                 ' SubItems(1) the group or user name.
-                Dim strGroupName As String = MainFrm.FinalGroupLst.Items(0).Text
-                Dim strGroupPriority As String = MainFrm.FinalGroupLst.Items(0).SubItems(1).Text
+                Dim strGroupPriority As String = MainFrm.FinalGroupLst.Items(0).Text
+                Dim strGroupName As String = MainFrm.FinalGroupLst.Items(0).SubItems(1).Text
                 Dim strType As String = MainFrm.FinalGroupLst.Items(0).SubItems(2).Text
                 ' The first row is removed and added back with image index 0, keeping the same
                 ' three columns.
                 MainFrm.FinalGroupLst.Items(0).Remove()
-                lstItem = New ListViewItem(strGroupName, 0)
-                lstItem.SubItems.Add(strGroupPriority)
+                lstItem = New ListViewItem(strGroupPriority, 0)
+                lstItem.SubItems.Add(strGroupName)
                 lstItem.SubItems.Add(strType)
                 MainFrm.FinalGroupLst.Items.Add(lstItem)
             Catch ex As Exception
@@ -275,12 +273,12 @@ Partial Module FileFolderInOut
                 MainFrm.FinalGroupLst.Items.Add(lstItem)
             End If
 
-            strGroupNames = MainFrm.FinalGroupLst.Items(0).Text
-            Dim strGroupPriority2 As String = MainFrm.FinalGroupLst.Items(0).SubItems(1).Text
+            strGroupPriority2 = MainFrm.FinalGroupLst.Items(0).Text
+            Dim strGroupName2 As String = MainFrm.FinalGroupLst.Items(0).SubItems(1).Text
             Dim strType2 As String = MainFrm.FinalGroupLst.Items(0).SubItems(2).Text
             MainFrm.FinalGroupLst.Items(0).Remove()
-            lstItem = New ListViewItem(strGroupNames, 0)
-            lstItem.SubItems.Add(strGroupPriority2)
+            lstItem = New ListViewItem(strGroupPriority2, 0)
+            lstItem.SubItems.Add(strGroupName2)
             lstItem.SubItems.Add(strType2)
             MainFrm.FinalGroupLst.Items.Add(lstItem)
 
