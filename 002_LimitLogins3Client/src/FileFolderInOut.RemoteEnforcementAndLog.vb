@@ -16,8 +16,7 @@ Partial Module FileFolderInOut
     ''' </summary>
     Function CreateRemoteEnforcement(ByVal Enforcement As String, ByVal strComputer As String)
         Try
-            Dim strForce, strExeString As String
-            Dim ExeString As Object = 0
+            Dim strForce As String
             Dim strFileName As String
             If MySQL.CheckIfDB = True Then
                 ' The database stores "Unload" unchanged and prefixes any other order with "Force
@@ -95,14 +94,12 @@ Partial Module FileFolderInOut
                     Dim myCommand As New MySqlCommand(strGroupQuery, mySqlConnect1)
                     myCommand.Parameters.AddWithValue("@DomainName", MainFrm.str1DomainName)
                     myCommand.Parameters.AddWithValue("@UserName", MainFrm.UserNameData.Text)
-                    Dim objLoopter As Object = 0
                     mySqlConnect1.Open()
                     Dim objReader As MySqlDataReader
                     objReader = myCommand.ExecuteReader()
                     Do While objReader.Read()
                         ' Column index 1 of computerinfo is used as the computer name.
                         CreateRemoteEnforcement(Enforcement, objReader.GetString(1))
-                        objLoopter = objLoopter + 1
                     Loop
                     objReader.Close()
                     mySqlConnect1.Close()
@@ -123,7 +120,6 @@ Partial Module FileFolderInOut
                     Dim myCommand As New MySqlCommand(strGroupQuery, mySqlConnect1)
                     myCommand.Parameters.AddWithValue("@DomainName", MainFrm.str1DomainName)
                     myCommand.Parameters.AddWithValue("@UserName", MainFrm.UserNameData.Text)
-                    Dim objLoopter As Object = 0
                     mySqlConnect1.Open()
                     Dim objReader As MySqlDataReader
                     objReader = myCommand.ExecuteReader()
@@ -133,7 +129,6 @@ Partial Module FileFolderInOut
                         If objReader.GetString(1).ToLower <> MainFrm.ComputerNameData.Text.ToLower Then
                             CreateRemoteEnforcement(Enforcement, objReader.GetString(1))
                         End If
-                        objLoopter = objLoopter + 1
                     Loop
                     objReader.Close()
                     mySqlConnect1.Close()
