@@ -16,16 +16,16 @@ Partial Module FileFolderInOut
         Dim lineText As String
         Dim lineReadCount As Integer
         Dim ROobjfile As Object
-        Dim UserGroupDirctory As String = "Users"
+        Dim UserGroupDirectory As String = "Users"
         ' FinalGroupLst must hold at least one item with a third subitem, or this line throws
         ' before anything is loaded. "Group" selects the Groups folder and "Users" the Users
         ' folder. Any other text keeps the Users folder and leaves PolicySetFromData unchanged
         ' from the previous call.
         If MainFrm.FinalGroupLst.Items(0).SubItems(2).Text.ToString = "Group" Then
-            UserGroupDirctory = "Groups"
+            UserGroupDirectory = "Groups"
             MainFrm.PolicySetFromData.Text = "Group"
         ElseIf MainFrm.FinalGroupLst.Items(0).SubItems(2).Text.ToString = "Users" Then
-            UserGroupDirctory = "Users"
+            UserGroupDirectory = "Users"
             MainFrm.PolicySetFromData.Text = "User"
         End If
 
@@ -164,11 +164,11 @@ Partial Module FileFolderInOut
         Else
 
             ''''''''''''' INI
-            If System.IO.File.Exists(MainFrm.ServerShareData.Text & "\Ini\" & UserGroupDirctory & "\" & strUserName & ".ini") = True Then
+            If System.IO.File.Exists(MainFrm.ServerShareData.Text & "\Ini\" & UserGroupDirectory & "\" & strUserName & ".ini") = True Then
                 Try
                     ' The share file is copied over the local Logins.ini first, and only the local
                     ' copy is read. Any earlier local copy is always overwritten.
-                    File.Copy(MainFrm.ServerShareData.Text & "\Ini\" & UserGroupDirctory & "\" & strUserName & ".ini", My.Application.Info.DirectoryPath & "\Logins.ini", True)
+                    File.Copy(MainFrm.ServerShareData.Text & "\Ini\" & UserGroupDirectory & "\" & strUserName & ".ini", My.Application.Info.DirectoryPath & "\Logins.ini", True)
                     ROobjfile = New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\Logins.ini")
                     lineText = ROobjfile.ReadLine
                     Do Until lineText Is Nothing
