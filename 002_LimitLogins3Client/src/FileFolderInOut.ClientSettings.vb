@@ -21,10 +21,10 @@ Partial Module FileFolderInOut
         ' before anything is loaded. "Group" selects the Groups folder and "Users" the Users
         ' folder. Any other text keeps the Users folder and leaves PolicySetFromData unchanged
         ' from the previous call.
-        If MainFrm.FinalGroupLst.Items(0).SubItems(2).Text.ToString = "Group" Then
+        If MainFrm.FinalGroupLst.Items(0).SubItems(2).Text = "Group" Then
             UserGroupDirectory = "Groups"
             MainFrm.PolicySetFromData.Text = "Group"
-        ElseIf MainFrm.FinalGroupLst.Items(0).SubItems(2).Text.ToString = "Users" Then
+        ElseIf MainFrm.FinalGroupLst.Items(0).SubItems(2).Text = "Users" Then
             UserGroupDirectory = "Users"
             MainFrm.PolicySetFromData.Text = "User"
         End If

@@ -23,7 +23,7 @@ Partial Module FileFolderInOut
                 ' This is read once so that the same logon time goes into every statement below.
                 Dim f1DateLoggedIn As Date = MainFrm.FirstLoginTime
                 ' The applied group's name may hold a quote, so it goes in as a parameter.
-                Dim AppliedGroup As New MySqlParameter("@AppliedGroup", MainFrm.FinalGroupLst.Items(0).SubItems(1).Text.ToString)
+                Dim AppliedGroup As New MySqlParameter("@AppliedGroup", MainFrm.FinalGroupLst.Items(0).SubItems(1).Text)
                 ' A row is keyed by user, computer, domain and SessionID (MainFrm.RandomNumber). A
                 ' new session for the same user and computer therefore gets its own row instead of
                 ' taking over an older one.

@@ -208,7 +208,7 @@ Partial Module FileFolderInOut
             If MySQL.CheckIfDB = True Then
                 ' Needs at least one item in FinalGroupLst with a second column. Otherwise the
                 ' exception falls into the empty Catch and the entry is lost.
-                MySQL.MySQLupdateRecord("INSERT INTO logfiles VALUES (null,'" & MySqlHelper.EscapeString(MainFrm.UserNameData.Text) & "','" & MySqlHelper.EscapeString(MainFrm.ComputerNameData.Text) & "','" & MySqlHelper.EscapeString(MainFrm.str1DomainName) & "','" & DateTime.Now.ToString("t") & "','" & DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss") & "','" & MainFrm.RandomNumber & "','" & MySqlHelper.EscapeString(Message) & "','" & MySqlHelper.EscapeString(MainFrm.FinalGroupLst.Items(0).SubItems(1).Text.ToString) & "')")
+                MySQL.MySQLupdateRecord("INSERT INTO logfiles VALUES (null,'" & MySqlHelper.EscapeString(MainFrm.UserNameData.Text) & "','" & MySqlHelper.EscapeString(MainFrm.ComputerNameData.Text) & "','" & MySqlHelper.EscapeString(MainFrm.str1DomainName) & "','" & DateTime.Now.ToString("t") & "','" & DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss") & "','" & MainFrm.RandomNumber & "','" & MySqlHelper.EscapeString(Message) & "','" & MySqlHelper.EscapeString(MainFrm.FinalGroupLst.Items(0).SubItems(1).Text) & "')")
             Else
                 ' The local log is written first, so it still gets the entry when the share is
                 ' unreachable.
@@ -216,15 +216,15 @@ Partial Module FileFolderInOut
                 ' Fields are joined without quoting, so a comma in Message adds extra fields. The
                 ' "t" format is the culture's short time, such as "2:05 PM" in en-US, unlike the
                 ' database timestamp.
-                ServerWrite.WriteLine(MainFrm.UserNameData.Text & "," & MainFrm.ComputerNameData.Text & "," & MainFrm.str1DomainName & "," & DateTime.Now.ToString("t") & "," & DateTime.Now.ToString("MM/dd/yyyy") & "," & MainFrm.RandomNumber & "," & Message & "," & MainFrm.FinalGroupLst.Items(0).SubItems(1).Text.ToString)
+                ServerWrite.WriteLine(MainFrm.UserNameData.Text & "," & MainFrm.ComputerNameData.Text & "," & MainFrm.str1DomainName & "," & DateTime.Now.ToString("t") & "," & DateTime.Now.ToString("MM/dd/yyyy") & "," & MainFrm.RandomNumber & "," & Message & "," & MainFrm.FinalGroupLst.Items(0).SubItems(1).Text)
                 ServerWrite.Close()
                 If IO.Directory.Exists(MainFrm.ServerShareData.Text & "\Data\Logs") = True Then
                     ServerWrite = New StreamWriter(MainFrm.ServerShareData.Text & "\Data\Logs\" & "\" & MainFrm.UserNameData.Text & ".log", True)
-                    ServerWrite.WriteLine(MainFrm.UserNameData.Text & "," & MainFrm.ComputerNameData.Text & "," & MainFrm.str1DomainName & "," & DateTime.Now.ToString("t") & "," & DateTime.Now.ToString("MM/dd/yyyy") & "," & MainFrm.RandomNumber & "," & Message & "," & MainFrm.FinalGroupLst.Items(0).SubItems(1).Text.ToString)
+                    ServerWrite.WriteLine(MainFrm.UserNameData.Text & "," & MainFrm.ComputerNameData.Text & "," & MainFrm.str1DomainName & "," & DateTime.Now.ToString("t") & "," & DateTime.Now.ToString("MM/dd/yyyy") & "," & MainFrm.RandomNumber & "," & Message & "," & MainFrm.FinalGroupLst.Items(0).SubItems(1).Text)
                     ServerWrite.Close()
                 End If
                 ServerWrite = New StreamWriter(MainFrm.ServerShareData.Text & "\Data\Logins.log", True)
-                ServerWrite.WriteLine(MainFrm.UserNameData.Text & "," & MainFrm.ComputerNameData.Text & "," & MainFrm.str1DomainName & "," & DateTime.Now.ToString("t") & "," & DateTime.Now.ToString("MM/dd/yyyy") & "," & MainFrm.RandomNumber & "," & Message & "," & MainFrm.FinalGroupLst.Items(0).SubItems(1).Text.ToString)
+                ServerWrite.WriteLine(MainFrm.UserNameData.Text & "," & MainFrm.ComputerNameData.Text & "," & MainFrm.str1DomainName & "," & DateTime.Now.ToString("t") & "," & DateTime.Now.ToString("MM/dd/yyyy") & "," & MainFrm.RandomNumber & "," & Message & "," & MainFrm.FinalGroupLst.Items(0).SubItems(1).Text)
                 ServerWrite.Close()
             End If
         Catch ex As Exception

@@ -142,7 +142,7 @@ Partial Public Class MainFrm
 
             ' Client settings come from the first row only. The row count was already checked
             ' above.
-            ReadClientFile(FinalGroupLst.Items.Item(0).SubItems.Item(1).Text.ToString)
+            ReadClientFile(FinalGroupLst.Items.Item(0).SubItems.Item(1).Text)
             AddLoginToServer(UserNameData.Text, ComputerNameData.Text)
 
 450:        CheckIfTrialVersion()

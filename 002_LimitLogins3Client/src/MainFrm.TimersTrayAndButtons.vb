@@ -421,7 +421,7 @@ Partial Public Class MainFrm
 
                     ' The client file name comes from the first row's second column. An empty list
                     ' throws, and the exception is logged below.
-                    FileFolderInOut.ReadClientFile(FinalGroupLst.Items(0).SubItems(1).Text.ToString)
+                    FileFolderInOut.ReadClientFile(FinalGroupLst.Items(0).SubItems(1).Text)
                     If str74SyncReloads = True AndAlso (str43EnableRemoteCmds Or str65MessageEnabled = True) Then
                         FileFolderInOut.RemoteExeFile()
                     End If
