@@ -518,8 +518,8 @@ Partial Public Class MainFrm
 
         If MsgBox("Are you sure you want to remotely logout the selected computer(s)?", MsgBoxStyle.YesNo, "Are you sure?") = MsgBoxResult.Yes Then
             Dim startCount As Object = 0
-            Dim something = ComputersLst.SelectedItems.Item(startCount)
-            For Each something In ComputersLst.SelectedItems
+            Dim selectedItem = ComputersLst.SelectedItems.Item(startCount)
+            For Each selectedItem In ComputersLst.SelectedItems
                 ' startCount indexes SelectedItems in the same order the loop walks them, so each
                 ' selected computer gets one LogOff.
                 FileFolderInOut.CreateRemoteEnforcement("LogOff", ComputersLst.SelectedItems.Item(startCount).text)
