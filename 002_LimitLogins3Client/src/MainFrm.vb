@@ -208,29 +208,4 @@ Partial Public Class MainFrm
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents AllOfMyComputersINCLUDINGThisOneToolStripMenuItem1NEW As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ShutdownToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents AllOfMyComputersBesidesThisOneToolStripMenuItem1NEW As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents AllOfMyComputersINCLUDINGThisOneToolStripMenuItem2NEW As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SuspendToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents AllOfMyComputersBesidesThisOneToolStripMenuItem2NEW As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents AllOfMyComputersINCLUDINGThisOneToolStripMenuItem3NEW As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents HibernateToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents AllOfMyComputersBesidesThisOneToolStripMenuItem3NEW As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents AllOfMyComputersINCLUDINGThisOneToolStripMenuItem4NEW As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents LockToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents AllOfMyComputersExceptThisOneToolStripMenuItemNEW As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents AllOfMyComputersINCLUDINGThisOneToolStripMenuItem5NEW As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents SendAMessageToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DBPictureBox As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
-    Friend WithEvents DelayEmailSend As System.Windows.Forms.Timer
-
 End Class
