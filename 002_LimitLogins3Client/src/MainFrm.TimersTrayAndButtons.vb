@@ -293,8 +293,8 @@ Partial Public Class MainFrm
                 FinalGroupLst.Visible = True
                 Me.Height = 578
                 ' Setting this text raises TextChanged, which sets the button to "Enter". The
-                ' button text must therefore be set after it, as on the following lines and at
-                ' 245.
+                ' button text must therefore be set after it, as on the following lines and in
+                ' the "simple" branch above.
                 PasswordBoxData.Text = "simple"
                 PasswordBoxData.Visible = False
                 AdvancedBtn.Text = "Simple"
