@@ -838,10 +838,10 @@ Partial Class Form1
         Me.RefreshUserListBtn.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
         Me.RefreshUserListBtn.Image = CType(resources.GetObject("RefreshUserListBtn.Image"), System.Drawing.Image)
         Me.RefreshUserListBtn.ImageTransparentColor = System.Drawing.Color.Magenta
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
-        InitializeComponentPart5()
+        InitializeUsersComputersOverviewLogins()
+        InitializeLoginsScheduleSecurityEmail()
+        InitializeLogFilesToolsConnections()
+        InitializeStatusStripTimersForm()
     End Sub
 
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
