@@ -264,7 +264,7 @@ Partial Public Class Form1
                     ' name, with no space added. The stored path must therefore end with whatever
                     ' the tool expects before a host, e.g. "tool.exe /v:" plus "PC01" gives
                     ' "tool.exe /v:PC01".
-                    Shell(ConPath & "" & ComputersLst.SelectedItems(value).Text, AppWinStyle.NormalFocus)
+                    Shell(ConPath & ComputersLst.SelectedItems(value).Text, AppWinStyle.NormalFocus)
                     value += 1
                 Next lvi
             End If
@@ -296,7 +296,7 @@ Partial Public Class Form1
                     ' Same joining rule as the name-based connect, but the host comes from the
                     ' third column (SubItems index 2) of the selected row instead of the item
                     ' text.
-                    Shell(ConPath & "" & ComputerInfoLst.SelectedItems(value).SubItems(2).Text, AppWinStyle.NormalFocus)
+                    Shell(ConPath & ComputerInfoLst.SelectedItems(value).SubItems(2).Text, AppWinStyle.NormalFocus)
                     value += 1
                 Next lvi
             End If

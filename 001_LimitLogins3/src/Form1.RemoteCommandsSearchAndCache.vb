@@ -18,19 +18,18 @@ Partial Public Class Form1
 
             Else
                 If ComputerInfoLst.SelectedItems.Count < 1 Then
-                    ' MsgBox style 64 is vbInformation.
-                    MsgBox("You must select at least 1 computer from the list.", 64, "Select a computer")
+                    MsgBox("You must select at least 1 computer from the list.", MsgBoxStyle.Information, "Select a computer")
                 Else
                     Dim i = 0
                     ' The stored RemoteConnection value is decrypted into a command prefix. Each
                     ' computer name is appended with no separator, so the stored command must end
                     ' with whatever separator it needs.
-                    Dim Focus = Crypto.Decrypt(GetSetting("Settings", "Preferences", "RemoteConnection", ""), "<encryption-key>")
+                    Dim ConPath = Crypto.Decrypt(GetSetting("Settings", "Preferences", "RemoteConnection", ""), "<encryption-key>")
                     Dim item = ComputerInfoLst.SelectedItems.Item(i)
                     For Each item In ComputerInfoLst.SelectedItems
                         ' One process starts per selected computer. The index i moves with the
                         ' loop, so each selected item is used exactly once.
-                        Shell(Focus & "" & ComputerInfoLst.SelectedItems.Item(i).Text, vbNormal)
+                        Shell(ConPath & ComputerInfoLst.SelectedItems.Item(i).Text, vbNormal)
                         i += 1
                     Next
                 End If
@@ -93,8 +92,8 @@ Partial Public Class Form1
             If oSave.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ' The file is offered for opening only when the export reports success.
                 If ExportListViewToCSV(oSave.FileName, ComputerInfoLst) = True Then
-                    ' Style 4 is vbYesNo, and a result of 6 is vbYes, so only Yes opens the file.
-                    If MsgBox("Spreadsheet created successfully.  Would you like to open the spreadsheet for viewing?", 4, "Open Spreadsheet?") = 6 Then
+                    ' Only Yes opens the file.
+                    If MsgBox("Spreadsheet created successfully.  Would you like to open the spreadsheet for viewing?", MsgBoxStyle.YesNo, "Open Spreadsheet?") = MsgBoxResult.Yes Then
                         ' Process.Start on a .csv path opens it with the program Windows
                         ' associates with that extension.
                         Process.Start(oSave.FileName)
@@ -381,11 +380,11 @@ Partial Public Class Form1
             End If
 
             If GroupsLst.SelectedItems.Count > 1 Then
-                MsgBox("Please select only 1 group at a time to cache.", 64, "Only one group")
+                MsgBox("Please select only 1 group at a time to cache.", MsgBoxStyle.Information, "Only one group")
             End If
 
             If GroupsLst.SelectedItems.Count = 0 Then
-                MsgBox("Please select 1 group to cache.", 64, "Select 1 group")
+                MsgBox("Please select 1 group to cache.", MsgBoxStyle.Information, "Select 1 group")
             End If
 
         Catch ex As Exception
@@ -405,8 +404,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub DeleteAllLogFilesBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteAllLogFilesBtn.Click
-        ' Style 3 is vbYesNoCancel, so only Yes deletes.
-        If MsgBox("Are you sure you want to delete ALL log files?", 3, "Are you sure") = vbYes Then
+        ' Only Yes deletes.
+        If MsgBox("Are you sure you want to delete ALL log files?", MsgBoxStyle.YesNoCancel, "Are you sure") = vbYes Then
             ' The domain text sits inside a single-quoted SQL literal, so it is escaped first.
             ' Every log row for the domain in DomainsCombo is deleted, not just the rows shown in
             ' LogList.
@@ -416,7 +415,7 @@ Partial Public Class Form1
 
     Private Sub DeleteSelectedLogFilesBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteSelectedLogFilesBtn.Click
 
-        If MsgBox("Are you sure you want to delete the selected log files?", 3, "Are you sure") = vbYes Then
+        If MsgBox("Are you sure you want to delete the selected log files?", MsgBoxStyle.YesNoCancel, "Are you sure") = vbYes Then
             ' A row is matched on its eight shown columns (logfiles in list order); LIMIT 1 deletes
             ' one of identical rows per selected row.
             Dim LogColumns() As String = {"User", "Computer", "Domain", "Time", "Date", "LoginCode", "TypeOfLog", "PolicyApplied"}
