@@ -398,7 +398,7 @@ Partial Public Class Form1
                 ' Process.Start opens it with whatever program is associated with the file type.
                 If FileFolderInOut.ExportListViewToCSV(sfdExporter.FileName, LogList) = True Then
                     If MsgBox("Spreadsheet created successfully.  Would you like to open the spreadsheet for viewing?", MsgBoxStyle.YesNo, "Open Spreadsheet?") = vbYes Then
-                        System.Diagnostics.Process.Start(CStr(sfdExporter.FileName))
+                        System.Diagnostics.Process.Start(sfdExporter.FileName)
                     End If
                 End If
 
@@ -420,7 +420,7 @@ Partial Public Class Form1
             If sfdExporter.ShowDialog = DialogResult.OK Then
                 If FileFolderInOut.ExportListViewToCSV(sfdExporter.FileName, ComputerInfoLst) = True Then
                     If MsgBox("Spreadsheet created successfully.  Would you like to open the spreadsheet for viewing?", MsgBoxStyle.YesNo, "Open Spreadsheet?") = vbYes Then
-                        System.Diagnostics.Process.Start(CStr(sfdExporter.FileName))
+                        System.Diagnostics.Process.Start(sfdExporter.FileName)
                     End If
                 End If
 
