@@ -82,9 +82,8 @@ Partial Module FileFolderInOut
                             Next
                         End With
                         comp = comp & ") AND DomainName=@domain"
-                        Dim queryString As String = comp
                         Dim connection As New MySqlConnection(MySQL.LoadDBSettings())
-                        Dim command As New MySqlCommand(queryString, connection)
+                        Dim command As New MySqlCommand(comp, connection)
                         For idx As Integer = 0 To userValues.Count - 1
                             command.Parameters.AddWithValue("@p" & idx, userValues(idx))
                         Next
@@ -122,9 +121,8 @@ Partial Module FileFolderInOut
                                 Next
                             End With
                             grp = grp & ") AND DomainName=@domain"
-                            Dim queryString As String = grp
                             Dim connection As New MySqlConnection(MySQL.LoadDBSettings())
-                            Dim command As New MySqlCommand(queryString, connection)
+                            Dim command As New MySqlCommand(grp, connection)
                             For idx As Integer = 0 To groupValues.Count - 1
                                 command.Parameters.AddWithValue("@p" & idx, groupValues(idx))
                             Next
