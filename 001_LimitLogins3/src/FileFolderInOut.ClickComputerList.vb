@@ -76,9 +76,8 @@ Partial Module FileFolderInOut
                         i = i + 1
                     Next
                     query = query & "AND DomainName=@DomainName"
-                    Dim Update_Db As String = query
                     Dim objConnection As New MySqlConnection(LoadDBSettings())
-                    Dim objCommand As New MySqlCommand(Update_Db, objConnection)
+                    Dim objCommand As New MySqlCommand(query, objConnection)
                     For n As Integer = 0 To computerNames.Count - 1
                         ' Only the placeholder names are built into the SQL text; the computer
                         ' names themselves go in as parameter values.
