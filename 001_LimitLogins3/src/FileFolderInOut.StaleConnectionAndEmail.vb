@@ -17,8 +17,6 @@ Partial Module FileFolderInOut
             ' 120 gives reload 3*120+120 = 480 and stale 6*120+120 = 840. ConnectInt 60 gives 300
             ' and 480, and the stale floor raises 480 to 600.
             Const StaleInterval As Integer = 6
-            Dim tmpDateLastCheckedIn As DateTime = DateLastCheckedIn
-            Dim tmpDateCurrent As DateTime = Now
             Dim tmpDateDifference As TimeSpan
 
             ReloadInterval = ReloadInterval * ConnectInt + 120
@@ -32,7 +30,7 @@ Partial Module FileFolderInOut
                 tmpStaleInterval = 600
             End If
 
-            tmpDateDifference = tmpDateCurrent.Subtract(tmpDateLastCheckedIn)
+            tmpDateDifference = Now.Subtract(DateLastCheckedIn)
 
             'reloading
             If tmpDateDifference.TotalSeconds < ReloadInterval Then
