@@ -16,8 +16,7 @@ Module MySQL
         If Form1.dbGlobalIsSet = True Or Form1.dbDomainIsSet = True Or Form1.dbSubServerIsSet = True Then
             ' The port is always 3306 and the connect timeout 20 seconds; only name, server, user
             ' and password come from Form1.
-            Dim connection_string As String = "Database=" & Form1.dbName & ";Server=" & Form1.dbServer & ";Port=3306;User Id=" & Form1.dbUser & ";Password=" & Form1.dbPass & ";Connection Timeout=20"
-            LoadDBSettings = connection_string
+            LoadDBSettings = "Database=" & Form1.dbName & ";Server=" & Form1.dbServer & ";Port=3306;User Id=" & Form1.dbUser & ";Password=" & Form1.dbPass & ";Connection Timeout=20"
         Else
 
         End If
@@ -63,8 +62,7 @@ Module MySQL
 
         ' On any exception, which is logged, the function returns 0, not the partial count.
         Try
-            Dim query As String = query2
-            Dim cmd As New MySqlCommand(query, cn)
+            Dim cmd As New MySqlCommand(query2, cn)
             cn.Open()
             Dim dr As MySqlDataReader = cmd.ExecuteReader
             ' Every row is read to the end to count it, so the cost grows with the result size.
