@@ -61,8 +61,7 @@ Public Class ChangeLanguageFrm
         Try
             If Directory.Exists((My.Application.Info.DirectoryPath & "\Languages\")) Then
                 Dim filteredFiles As String() = Directory.GetFiles(My.Application.Info.DirectoryPath & "\Languages\", "*.ini")
-                For Each tFile As String In filteredFiles
-                    Dim langFile As String = tFile
+                For Each langFile As String In filteredFiles
                     If langFile <> "" Then
                         langFile = Path.GetFileName(langFile)
                         langFile = Strip(langFile, ".ini")

@@ -288,15 +288,12 @@ Partial Public Class Form1
                     ' The parentheses keep the domain test applied to every OR'd user, not only
                     ' the last one.
                     strQuery &= ") AND Domain=@Domain"
-                    Dim MySQLCommand2 As String
                     Dim MySQLConnection2 As MySqlConnection
                     Dim MySQLCmd2 As MySqlCommand
                     Dim MySQLReader2 As MySqlDataReader
 
-                    MySQLCommand2 = strQuery
-
                     MySQLConnection2 = New MySqlConnection(MySQL.LoadDBSettings)
-                    MySQLCmd2 = New MySqlCommand(MySQLCommand2, MySQLConnection2)
+                    MySQLCmd2 = New MySqlCommand(strQuery, MySQLConnection2)
                     ' Placeholder numbers here must match the ones written into the query text.
                     ' Both loops walk SelectedItems in the same order starting at 0, so @User0 is
                     ' always the first selected item's text.
