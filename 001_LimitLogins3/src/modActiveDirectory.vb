@@ -16,22 +16,22 @@ Module modActiveDirectory
         Dim strUserObject As String
         Dim strFullName As String
         Dim objADUser As Object
-        Dim strAllDomains As String
-        Dim strFilterType As String
+        Dim strDomain As String
+        Dim strLogin As String
 
         If strDomainName = "" Then
-            strAllDomains = GetDomainName()
+            strDomain = GetDomainName()
         Else
-            strAllDomains = strDomainName
+            strDomain = strDomainName
         End If
 
         If strLoginName = "" Then
-            strFilterType = GetLoginName()
+            strLogin = GetLoginName()
         Else
-            strFilterType = strLoginName
+            strLogin = strLoginName
         End If
 
-        strUserObject = "WinNT://" & strAllDomains & "/" & strFilterType
+        strUserObject = "WinNT://" & strDomain & "/" & strLogin
 
         Try
             objUser = New DirectoryEntry(strUserObject)
