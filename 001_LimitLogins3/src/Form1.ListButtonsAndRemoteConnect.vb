@@ -66,7 +66,7 @@ Partial Public Class Form1
         'For Loop - Must be dimmed before the loop because they will be used outside the loop.
         Dim z As Object, SelectedGpFullName, ReturnedUsers As String
         Dim value As Object
-        Dim AdComputer As Object
+        Dim SelectedGroup As Object
         For value = 0 To GroupsLst.Items.Count - 1
             GroupsLst.Items(value).Selected = True
         Next value
@@ -79,12 +79,12 @@ Partial Public Class Form1
         ' With SpeedyGroupBtnChk checked, no per-group lookup runs. The user list is only rebuilt
         ' by ClickUserList below.
         If SpeedyGroupBtnChk.Checked = False Then
-            AdComputer = GroupsLst.SelectedItems.Item(value)
-            For Each AdComputer In GroupsLst.SelectedItems
+            SelectedGroup = GroupsLst.SelectedItems.Item(value)
+            For Each SelectedGroup In GroupsLst.SelectedItems
                 SelectedGpFullName = GroupsLst.SelectedItems.Item(z).Text
                 ReturnedUsers = GetGroupUsers(DomainsCombo.Text, SelectedGpFullName)
                 z += 1
-            Next AdComputer
+            Next SelectedGroup
         End If
         FileFolderInOut.ClickUserList(False)
         ' Groups can share members, so duplicates are removed only after every selected group has
@@ -99,7 +99,7 @@ Partial Public Class Form1
         'For Loop - Must be dimmed before the loop because they will be used outside the loop.
         Dim z As Object, SelectedGpFullName, ReturnedUsers As String
         Dim value As Object
-        Dim AdComputer As Object
+        Dim SelectedGroup As Object
         For value = 0 To GroupsLst.Items.Count - 1
             GroupsLst.Items(value).Selected = False
         Next value
@@ -109,12 +109,12 @@ Partial Public Class Form1
         On Error Resume Next
         UserNameLst.Items.Clear()
         z = 0
-        AdComputer = GroupsLst.SelectedItems.Item(value)
-        For Each AdComputer In GroupsLst.SelectedItems
+        SelectedGroup = GroupsLst.SelectedItems.Item(value)
+        For Each SelectedGroup In GroupsLst.SelectedItems
             SelectedGpFullName = GroupsLst.SelectedItems.Item(z).Text
             ReturnedUsers = GetGroupUsers(DomainsCombo.Text, SelectedGpFullName)
             z += 1
-        Next AdComputer
+        Next SelectedGroup
         FileFolderInOut.ClickUserList(False)
         GeneralSystem.RemoveDuplicatesFromListBox(UserNameLst)
         Me.Cursor = Cursors.Default
