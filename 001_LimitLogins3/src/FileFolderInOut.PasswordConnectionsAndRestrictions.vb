@@ -93,7 +93,7 @@ Partial Module FileFolderInOut
         Return Nothing
     End Function
 
-    Public Function RemoveComputerConnection1()
+    Public Function RemoveLoggedInComputerConnection()
         Dim lngY As Integer
 
         If CheckIfDB() = True Then
@@ -128,7 +128,7 @@ Partial Module FileFolderInOut
         Return Nothing
     End Function
 
-    Public Function RemoveComputerConnection2()
+    Public Function RemoveComputerInfoConnection()
         Dim lngY As Integer
 
         If CheckIfDB() = True Then

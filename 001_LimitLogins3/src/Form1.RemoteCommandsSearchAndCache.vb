@@ -121,7 +121,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub RemoveComputerConnectionBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveComputerConnectionBtn.Click
-        RemoveComputerConnection1()
+        RemoveLoggedInComputerConnection()
     End Sub
 
     ' The orders are the client Enforcement form's own: LogOff, Reboot, PowerOff and Unload.
@@ -173,7 +173,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        RemoveComputerConnection2()
+        RemoveComputerInfoConnection()
     End Sub
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -491,11 +491,11 @@ Partial Public Class Form1
     End Sub
 
     Private Sub RemoveComputerConnectionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveComputerConnectionToolStripMenuItem.Click
-        FileFolderInOut.RemoveComputerConnection2()
+        FileFolderInOut.RemoveComputerInfoConnection()
     End Sub
 
     Private Sub RemoveComputerConnectionToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveComputerConnectionToolStripMenuItem1.Click
-        FileFolderInOut.RemoveComputerConnection1()
+        FileFolderInOut.RemoveLoggedInComputerConnection()
     End Sub
 
     Private Sub StatusStrip1_ItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles StatusStrip1.ItemClicked
