@@ -39,8 +39,7 @@ Partial Module FileFolderInOut
         Dim lngCount As Integer
         Dim lngPosition As Object = 0
         Dim datLastLogin As DateTime
-        Dim newFileName As String
-        Dim ModFile As String
+        Dim UserLoginsFolder As String
         Dim strSubString As String
         Dim objFileReader As Object
         Dim strUser As String
@@ -75,11 +74,9 @@ Partial Module FileFolderInOut
                         If System.IO.File.Exists(STR_FILE) = True Then System.IO.File.Delete(STR_FILE)
 
                         ' The login copy is kept per user, as Logins\<user>\<computer>.lgn.
-                        newFileName = Form1.DirectoryData.Text & "\Data\Logins\" & strUser & "\"
-                        If System.IO.File.Exists(newFileName & varListView.SelectedItems.Item(lngPosition).Text & ".lgn") = True Then
-                            ModFile = Form1.DirectoryData.Text & "\Data\Logins\" & strUser & "\"
-
-                            System.IO.File.Delete(ModFile & varListView.SelectedItems.Item(lngPosition).Text & ".lgn")
+                        UserLoginsFolder = Form1.DirectoryData.Text & "\Data\Logins\" & strUser & "\"
+                        If System.IO.File.Exists(UserLoginsFolder & varListView.SelectedItems.Item(lngPosition).Text & ".lgn") = True Then
+                            System.IO.File.Delete(UserLoginsFolder & varListView.SelectedItems.Item(lngPosition).Text & ".lgn")
                         End If
                     End If
 
