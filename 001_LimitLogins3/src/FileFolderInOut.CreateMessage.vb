@@ -12,10 +12,10 @@ Partial Module FileFolderInOut
         Try
             Dim UserName As String
             Dim SameDir As Boolean
-            ' Used as a zero-based index into SelectedItems, not as a name. The For Each variable
+            ' A zero-based index into SelectedItems. The For Each variable
             ' is never read. Each pass works on the item at this index, so it must go up by one at
             ' the end of every pass to stay in step with the loop.
-            Dim ComputerName As Object = 0
+            Dim ComputerIndex As Object = 0
             Dim selecteditem As Object
             Dim dest As String
             Dim MsgFileInfo As Object
@@ -50,15 +50,15 @@ Partial Module FileFolderInOut
                     SameDir = False
                 End If
                 '* get the first computer selected from the list
-                selecteditem = Form1.ComputersLst.SelectedItems.Item(ComputerName)
+                selecteditem = Form1.ComputersLst.SelectedItems.Item(ComputerIndex)
                 '* We will loop though each item selected in the computers list and 
                 '* then proceed to work on each one
                 For Each selecteditem In Form1.ComputersLst.SelectedItems
                     '* check if this record exists
-                    If MySQLCountRowsInQuery("SELECT * FROM remote WHERE ComputerName = '" & MySqlHelper.EscapeString(Form1.ComputersLst.SelectedItems.Item(ComputerName).Text) & "' AND DomainName = '" & MySqlHelper.EscapeString(Form1.DomainsCombo.Text) & "' AND TypeOfRemote='RemoteMessage'") = 0 Then
+                    If MySQLCountRowsInQuery("SELECT * FROM remote WHERE ComputerName = '" & MySqlHelper.EscapeString(Form1.ComputersLst.SelectedItems.Item(ComputerIndex).Text) & "' AND DomainName = '" & MySqlHelper.EscapeString(Form1.DomainsCombo.Text) & "' AND TypeOfRemote='RemoteMessage'") = 0 Then
                         '* We will insert the record
                         MySQLupdateRecord("INSERT INTO remote VALUES (null," & _
-                                         "'" & MySqlHelper.EscapeString(Form1.ComputersLst.SelectedItems.Item(ComputerName).Text) & "'," & _
+                                         "'" & MySqlHelper.EscapeString(Form1.ComputersLst.SelectedItems.Item(ComputerIndex).Text) & "'," & _
                                          "'" & MySqlHelper.EscapeString(UserName) & "'," & _
                                          "'" & MySqlHelper.EscapeString(Form1.DomainsCombo.Text) & "'," & _
                                          "'" & "RemoteMessage" & "'," & _
@@ -81,35 +81,35 @@ Partial Module FileFolderInOut
                                             "AdminDomain='" & Form1.MessageLoopChk.Checked & "', " & _
                                             "DateEntered='" & DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss") & "', " & _
                                             "SoundFileName='" & MySqlHelper.EscapeString(Form1.MessageEnableSoundCmbo.Text) & "' " & _
-                                            "WHERE ComputerName = '" & MySqlHelper.EscapeString(Form1.ComputersLst.SelectedItems.Item(ComputerName).Text) & "' AND DomainName = '" & MySqlHelper.EscapeString(Form1.DomainsCombo.Text) & "' AND TypeOfRemote='RemoteMessage'")
+                                            "WHERE ComputerName = '" & MySqlHelper.EscapeString(Form1.ComputersLst.SelectedItems.Item(ComputerIndex).Text) & "' AND DomainName = '" & MySqlHelper.EscapeString(Form1.DomainsCombo.Text) & "' AND TypeOfRemote='RemoteMessage'")
                     End If
                     ' Moves to the next selected computer. Both the existence check and the write
                     ' use this index.
-                    ComputerName = ComputerName + 1
+                    ComputerIndex = ComputerIndex + 1
                 Next
             Else
                 '* get the first computer name selected from the list
-                selecteditem = Form1.ComputersLst.SelectedItems.Item(ComputerName)
+                selecteditem = Form1.ComputersLst.SelectedItems.Item(ComputerIndex)
                 '* Now we need to write the file for each computer selected in the list
                 For Each selecteditem In Form1.ComputersLst.SelectedItems
                     '**       HERE WE NEED TO CHECK FOR ALREADY PENDING * FILE CHECKER FILES AND DELETE
                     '**       THESE AS WE ARE GOING TO WRITE ANOTHER REPLACEMENT FILE AS THE OLD FILE
-                    If File.Exists(Form1.DirectoryData.Text & "\Data\Remote\Message" & Form1.ComputersLst.SelectedItems.Item(ComputerName).Text & ".rmt") Then
+                    If File.Exists(Form1.DirectoryData.Text & "\Data\Remote\Message" & Form1.ComputersLst.SelectedItems.Item(ComputerIndex).Text & ".rmt") Then
                         ' The message file is replaced rather than appended to, so a computer
                         ' holds at most one pending message.
-                        File.Delete(Form1.DirectoryData.Text & "\Data\Remote\Message" & Form1.ComputersLst.SelectedItems.Item(ComputerName).Text & ".rmt")
+                        File.Delete(Form1.DirectoryData.Text & "\Data\Remote\Message" & Form1.ComputersLst.SelectedItems.Item(ComputerIndex).Text & ".rmt")
                     End If
                     '* Now we will delete this file which was placed there just for system 
                     '* to start checking for file changes within directory
-                    If File.Exists(Form1.DirectoryData.Text & "\Data\Remote\" & Form1.ComputersLst.SelectedItems.Item(ComputerName).Text & ".one") Then
+                    If File.Exists(Form1.DirectoryData.Text & "\Data\Remote\" & Form1.ComputersLst.SelectedItems.Item(ComputerIndex).Text & ".one") Then
                         ' The marker is removed before the message is written and re-created
                         ' after, so its new write time always follows a complete message file.
-                        File.Delete(Form1.DirectoryData.Text & "\Data\Remote\" & Form1.ComputersLst.SelectedItems.Item(ComputerName).Text & ".one")
+                        File.Delete(Form1.DirectoryData.Text & "\Data\Remote\" & Form1.ComputersLst.SelectedItems.Item(ComputerIndex).Text & ".one")
                     End If
                     ' For example, a folder of X:\Share and computer PC01 give
                     ' X:\Share\Data\Remote\MessagePC01.rmt. The computer name is appended directly
                     ' after "Message".
-                    dest = Form1.DirectoryData.Text & "\Data\Remote\Message" & Form1.ComputersLst.SelectedItems.Item(ComputerName).Text & ".rmt"
+                    dest = Form1.DirectoryData.Text & "\Data\Remote\Message" & Form1.ComputersLst.SelectedItems.Item(ComputerIndex).Text & ".rmt"
                     ' A StreamWriter on a path creates the file or overwrites it.
                     MsgFileInfo = New StreamWriter(dest)
                     '* Now we will write all the data out to the selected 
@@ -145,7 +145,7 @@ Partial Module FileFolderInOut
                     '* not update the last date written file and therefore our * FILE CHECKER fails 
                     '* to work, so the last date written must be updated and forced by first writing
                     '* the source file with a different algorithm
-                    dest = Form1.DirectoryData.Text & "\Data\Remote\" & Form1.ComputersLst.SelectedItems.Item(ComputerName).Text & ".one"
+                    dest = Form1.DirectoryData.Text & "\Data\Remote\" & Form1.ComputersLst.SelectedItems.Item(ComputerIndex).Text & ".one"
                     ' Written only after the message file is closed, so a change to the marker
                     ' means the message can be read.
                     MsgFileInfo = New StreamWriter(dest)
@@ -160,7 +160,7 @@ Partial Module FileFolderInOut
                     MsgFileInfo.Close()
 
                     ' Keeps the index in step with the For Each loop for the next computer.
-                    ComputerName = ComputerName + 1
+                    ComputerIndex = ComputerIndex + 1
                 Next
             End If
             ' The function returns Nothing here too, so callers cannot tell success from failure
