@@ -160,16 +160,17 @@ Partial Module FileFolderInOut
                 While myReader.Read
                     ' Column 0 is skipped and columns 1 to 8 are shown. GetString throws on a NULL
                     ' cell, which ends the load through the outer Catch.
-                    Form1.LogList.Items.Add(myReader.GetString(1))
-                    ' The new row is looked up by mynewitem, which matches its position only when
-                    ' LogList starts empty.
-                    Form1.LogList.Items.Item(mynewitem).SubItems.Add(myReader.GetString(2))
-                    Form1.LogList.Items.Item(mynewitem).SubItems.Add(myReader.GetString(3))
-                    Form1.LogList.Items.Item(mynewitem).SubItems.Add(myReader.GetString(4))
-                    Form1.LogList.Items.Item(mynewitem).SubItems.Add(myReader.GetString(5))
-                    Form1.LogList.Items.Item(mynewitem).SubItems.Add(myReader.GetString(6))
-                    Form1.LogList.Items.Item(mynewitem).SubItems.Add(myReader.GetString(7))
-                    Form1.LogList.Items.Item(mynewitem).SubItems.Add(myReader.GetString(8))
+                    ' The row gets all its columns before it is added: once a column has been
+                    ' clicked, each Add sorts LogList again by that column.
+                    Dim newRow As New ListViewItem(myReader.GetString(1))
+                    newRow.SubItems.Add(myReader.GetString(2))
+                    newRow.SubItems.Add(myReader.GetString(3))
+                    newRow.SubItems.Add(myReader.GetString(4))
+                    newRow.SubItems.Add(myReader.GetString(5))
+                    newRow.SubItems.Add(myReader.GetString(6))
+                    newRow.SubItems.Add(myReader.GetString(7))
+                    newRow.SubItems.Add(myReader.GetString(8))
+                    Form1.LogList.Items.Add(newRow)
                     mynewitem = mynewitem + 1
                 End While
                 myReader.Close()

@@ -311,16 +311,17 @@ Partial Public Class Form1
                     While MySQLReader2.Read
                         ' Column 0 of each row is skipped. Column 1 becomes the item text and
                         ' columns 2 to 8 become seven subitems.
-                        LogList.Items.Add(MySQLReader2.GetString(1))
-                        ' Count is the index of the row just added. It only lines up because the
-                        ' list was cleared above, so loaded rows start at index 0.
-                        LogList.Items(Count).SubItems.Add(MySQLReader2.GetString(2))
-                        LogList.Items(Count).SubItems.Add(MySQLReader2.GetString(3))
-                        LogList.Items(Count).SubItems.Add(MySQLReader2.GetString(4))
-                        LogList.Items(Count).SubItems.Add(MySQLReader2.GetString(5))
-                        LogList.Items(Count).SubItems.Add(MySQLReader2.GetString(6))
-                        LogList.Items(Count).SubItems.Add(MySQLReader2.GetString(7))
-                        LogList.Items(Count).SubItems.Add(MySQLReader2.GetString(8))
+                        ' The row gets all its columns before it is added: once a column has
+                        ' been clicked, each Add sorts LogList again by that column.
+                        Dim newRow As New ListViewItem(MySQLReader2.GetString(1))
+                        newRow.SubItems.Add(MySQLReader2.GetString(2))
+                        newRow.SubItems.Add(MySQLReader2.GetString(3))
+                        newRow.SubItems.Add(MySQLReader2.GetString(4))
+                        newRow.SubItems.Add(MySQLReader2.GetString(5))
+                        newRow.SubItems.Add(MySQLReader2.GetString(6))
+                        newRow.SubItems.Add(MySQLReader2.GetString(7))
+                        newRow.SubItems.Add(MySQLReader2.GetString(8))
+                        LogList.Items.Add(newRow)
 
                         Count = Count + 1
                     End While

@@ -263,7 +263,8 @@ Public Class RemoteAndLogsTests
         Assert.Equal({"11/30/2026,12/03/2026,01/02/2027", """bob"",""" & inApp.pcs(1) & """,""dom"",""8:00 AM"",""01/02/2027"",""12347"",""Logout"",""sales"","}, seen)
     End Sub
 
-    ' A12 in database mode: one selected log row is deleted, then all of the domain's rows.
+    ' A12 in database mode: one selected log row is deleted; after a sort by the Computer column,
+    ' Refresh lists every row with its eight columns; then all of the domain's rows are deleted.
     Public Function LogDelete() As String()
         OpenConsole(True)
         Dim user As String = "u" & pcs(0)
@@ -287,16 +288,19 @@ Public Class RemoteAndLogsTests
         main.DeleteSelectedLogFilesBtn.PerformClick()
         Dim countQuery As String = "SELECT * FROM logfiles WHERE Domain='" & MySqlHelper.EscapeString(Environment.MachineName) & "' AND User='" & user & "'"
         Dim left() As String = {MySQL.MySQLCountRowsInQuery(countQuery & " AND Date='2026-11-30 09:00:00'"), MySQL.MySQLCountRowsInQuery(countQuery), main.LogList.Items.Cast(Of ListViewItem).Count(Function(i) i.Text = user)}
+        GetType(ListView).GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.LogList, {New ColumnClickEventArgs(1)})
+        main.LogRefreshBtn.PerformClick()
+        Dim whole As Boolean = main.LogList.Items.Count = MySQL.MySQLCountRowsInQuery("SELECT * FROM logfiles") And main.LogList.Items.Cast(Of ListViewItem).All(Function(i) i.SubItems.Count = 8)
         Answer("Yes")
         main.DeleteAllLogFilesBtn.PerformClick()
         Forget()
-        Return left.Concat({MySQL.MySQLCountRowsInQuery(countQuery).ToString}).ToArray
+        Return left.Concat({whole.ToString, MySQL.MySQLCountRowsInQuery(countQuery).ToString}).ToArray
     End Function
 
     <Fact>
     Public Sub SelectedThenAllLogRowsAreDeleted()
         Dim seen() As String = Start(Of RemoteAndLogsTests)(Nothing).LogDelete()
-        Assert.Equal({"0", "2", "2", "0"}, seen)
+        Assert.Equal({"0", "2", "2", "True", "0"}, seen)
     End Sub
 
     ' A13 with share files: the client count adds the policies of the domain's share and of its
