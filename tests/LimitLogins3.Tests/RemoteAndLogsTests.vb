@@ -111,6 +111,11 @@ Public Class RemoteAndLogsTests
         Wait(300)
     End Sub
 
+    ' A click on a header of the log list, as the user sorts by that column.
+    Private Sub ClickLogColumn(ByVal column As Integer)
+        GetType(ListView).GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.LogList, {New ColumnClickEventArgs(column)})
+    End Sub
+
     Private Sub SelectComputers(ByVal ParamArray wanted() As String)
         For Each item As ListViewItem In main.ComputersLst.Items
             item.Selected = wanted.Contains(item.Text)
@@ -251,7 +256,7 @@ Public Class RemoteAndLogsTests
                                                         "bob," & pcs(1) & ",dom,8:00 AM,01/02/2027,12347,Logout,sales"})
         ShowTab(main.LogList)
         main.LogRefreshBtn.PerformClick()
-        GetType(ListView).GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.LogList, {New ColumnClickEventArgs(4)})
+        ClickLogColumn(4)
         ExportListViewToCSV(AppDir & "logs.csv", main.LogList)
         Return {String.Join(",", main.LogList.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(4).Text)), File.ReadAllLines(AppDir & "logs.csv")(3)}
     End Function
@@ -288,7 +293,7 @@ Public Class RemoteAndLogsTests
         main.DeleteSelectedLogFilesBtn.PerformClick()
         Dim countQuery As String = "SELECT * FROM logfiles WHERE Domain='" & MySqlHelper.EscapeString(Environment.MachineName) & "' AND User='" & user & "'"
         Dim left() As String = {MySQL.MySQLCountRowsInQuery(countQuery & " AND Date='2026-11-30 09:00:00'"), MySQL.MySQLCountRowsInQuery(countQuery), main.LogList.Items.Cast(Of ListViewItem).Count(Function(i) i.Text = user)}
-        GetType(ListView).GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.LogList, {New ColumnClickEventArgs(1)})
+        ClickLogColumn(1)
         main.LogRefreshBtn.PerformClick()
         Dim whole As Boolean = main.LogList.Items.Count = MySQL.MySQLCountRowsInQuery("SELECT * FROM logfiles") And main.LogList.Items.Cast(Of ListViewItem).All(Function(i) i.SubItems.Count = 8)
         Answer("Yes")
